@@ -1,0 +1,49 @@
+Partial Class WELRIVIA_MAIN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents m_toolbar As System.Windows.Forms.MenuStrip
+    Friend WithEvents m_menueRuestung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_menuewirtschaft As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SchatzkammerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BilanzToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_menuediplomatie As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_menuezugverwaltung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FestStationierteHeereToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZugabgabeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZugreihenfolgeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrüfeTruppenstärkeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrüfeRaumpunkteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HeeresstärkenGenerirenToolStripMenuItem_genHS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HandoutAlsTextfileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhaseÜberspringenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeigeEreignisseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_menueSpielleitung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoginToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menue_slverwaltung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerwaltungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KarteneditorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_menueBestiarium As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReichsverwaltungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LehensvergabeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReloadMapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToggleWindowSplitter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents m_menuePZEENDE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InfoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents p_TopMenue As System.Windows.Forms.Panel
+    Friend WithEvents m_panel_buttonbar As System.Windows.Forms.Panel
+    Friend WithEvents btn_phase As System.Windows.Forms.Button
+    Friend WithEvents Button_panel As System.Windows.Forms.Panel
+    Friend WithEvents btn_spalten As System.Windows.Forms.Button
+    Friend WithEvents btn_nextunit As System.Windows.Forms.Button
+    Friend WithEvents btn_zauberduell As System.Windows.Forms.Button
+    Friend WithEvents btn_katapultieren As System.Windows.Forms.Button
+    Friend WithEvents btn_auferobern As System.Windows.Forms.Button
+    Friend WithEvents btn_hf_tauschen As System.Windows.Forms.Button
+    Friend WithEvents btn_wanderrichten As System.Windows.Forms.Button
+    Friend WithEvents btn_bleibtstehen As System.Windows.Forms.Button
+    Friend WithEvents btn_teleportmodus As System.Windows.Forms.Button
+    Friend WithEvents btn_fusionieren As System.Windows.Forms.Button
+End Class
