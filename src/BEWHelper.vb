@@ -70,7 +70,7 @@ Public Class BEWHelper
     ''' Dictionary.Add throw ArgumentException.
     ''' </summary>
     Public Sub Init()
-        Using DS As Databoss = getdata(m_TableName)
+        Using DS As Databoss = DBConnection.getdata(m_TableName)
 
             For Each r As DataRow In DS.Table.Rows 'uebertraege aus DB in liste
                 Dim bi As New BEW_items 'BeweglichkeitsIten

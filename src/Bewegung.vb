@@ -168,7 +168,7 @@ Public Class Bewegung
             tempy = y - 1
         End If
         tempItem = New Mapitem
-        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(tempx, tempy)
+        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
         tempItem.Himmelsrichtung = Direction.NW
         tempItem.HimmelsrichtungRev = Direction.SO
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then
@@ -184,7 +184,7 @@ Public Class Bewegung
             tempx = x
         End If
         tempItem = New Mapitem
-        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(tempx, tempy)
+        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
         tempItem.Himmelsrichtung = Direction.NO
         tempItem.HimmelsrichtungRev = Direction.SW
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then
@@ -194,7 +194,7 @@ Public Class Bewegung
         tempx = x + 1
         tempy = y
         tempItem = New Mapitem
-        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(tempx, tempy)
+        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
         tempItem.Himmelsrichtung = Direction.NW
         tempItem.HimmelsrichtungRev = Direction.W
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then
@@ -209,7 +209,7 @@ Public Class Bewegung
             tempx = x
         End If
         tempItem = New Mapitem
-        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(tempx, tempy)
+        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
         tempItem.Himmelsrichtung = Direction.SO
         tempItem.HimmelsrichtungRev = Direction.NW
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then
@@ -224,7 +224,7 @@ Public Class Bewegung
             tempy = y + 1
         End If
         tempItem = New Mapitem
-        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(tempx, tempy)
+        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
         tempItem.Himmelsrichtung = Direction.SW
         tempItem.HimmelsrichtungRev = Direction.NO
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then
@@ -235,7 +235,7 @@ Public Class Bewegung
         tempy = y
 
         tempItem = New Mapitem
-        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(tempx, tempy)
+        tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
         tempItem.Himmelsrichtung = Direction.W
         tempItem.HimmelsrichtungRev = Direction.O
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then

@@ -287,7 +287,7 @@ Public Class CharGrid
 
             If (triggerByGrid) Then
 
-                r = WELRIVIA_MAIN.GetInstance().m_mapHelper.item(gf, kf)
+                r = WELRIVIA_MAIN.GetInstance().m_mapHelper(gf, kf)
                 'Bei Selection select Point 
                 If (WELRIVIA_MAIN.GetInstance().m_map.Visible) Then
 

@@ -19,7 +19,7 @@ Public Class DBTablenameHelper
         If m_dbtablelist.Count > 0 Then Exit Sub
 
         Dim doppelteTables As New List(Of String)
-        Using checkboss As New Databoss(MainConnstr, "DBTablesextern", "Select * from DBTablesextern")
+        Using checkboss As New Databoss(DBConnection.MainConnstr, "DBTablesextern", "Select * from DBTablesextern")
 
             For Each r As DataRow In checkboss.Table.Rows
                 Dim check As New DBTableitem

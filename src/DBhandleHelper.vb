@@ -11,7 +11,7 @@ Public Class DBhandleHelper
         If m_dbhandlelist.Count > 0 Then
             Return m_dbhandlelist
         End If
-        Using ibosscheck As Databoss = getdata("dbhandle")
+        Using ibosscheck As Databoss = DBConnection.getdata("dbhandle")
             For Each r As DataRow In ibosscheck.Table.Rows
                 Dim check As New DBHandleitem
                 check.DBName = CStr(r("DBname"))

@@ -41,7 +41,7 @@ Public Class Einschiffen
         ' With a ship but richtung -1, the height check is skipped entirely.
         If richtung > -1 Then
             ' A Kai value of 0 in the given direction means no quay that way, so HS 1 blocks.
-            If unit.HS >= 2 Or (unit.HS = 1 And kartenFeld.Kai(richtung) = 0S) Then
+            If unit.HS >= 2 Or (unit.HS = 1 And kartenFeld.Kai(CType(richtung, Direction)) = 0S) Then
                 Fehler.Warning = $"Diese Einheit kann in diesem Monat keinen weiteren Höhenunterschied überwinden"
                 Return False
             End If

@@ -41,11 +41,11 @@ Public Class GelaendeTypConverter
     End Function
 
     ''' <summary>
-    ''' Only Ozean and Tief count as water for finding ships.
+    ''' Only Wasser and Tiefsee count as water for finding ships.
     ''' </summary>
     Public Shared Function IsWasser(mapItem As Mapitem) As Boolean
         Select Case mapItem.GelaendeTyp
-            Case GelaendeTyp.Ozean, GelaendeTyp.Tief
+            Case GelaendeTyp.Wasser, GelaendeTyp.Tiefsee
                 Return True
             Case Else
                 Return False

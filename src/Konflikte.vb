@@ -171,7 +171,7 @@ Public Class Konflikte
         If Me.m_gridErobert.SelectedRows.Count = 0 Then Return
 
         Dim m As New Mapitem
-        m = WELRIVIA_MAIN.GetInstance.m_mapHelper.Item(CInt(Me.m_gridErobert.Item("ERGC_X", Me.m_gridErobert.SelectedRows(0).Index).Value), CInt(Me.m_gridErobert.Item("ERGC_Y", Me.m_gridErobert.SelectedRows(0).Index).Value))
+        m = WELRIVIA_MAIN.GetInstance.m_mapHelper(CInt(Me.m_gridErobert.Item("ERGC_X", Me.m_gridErobert.SelectedRows(0).Index).Value), CInt(Me.m_gridErobert.Item("ERGC_Y", Me.m_gridErobert.SelectedRows(0).Index).Value))
         ' The field's Reich is replaced by the player's ReichID, then the item is written back
         ' into m_DS_Karte.
         m.Reich = WELRIVIA_MAIN.GetInstance.ReichID

@@ -838,6 +838,25 @@ Public Class Mapitem
             m_streets(dir) = Value
         End Set
     End Property
+    ''' <summary>
+    ''' Der Standardindexer liefert die Straßenwerte einer Himmelsrichtung, wie Strasse(dir).
+    ''' </summary>
+    Default Public Property Anzahl_Wege_Himmelsrichtungen(ByVal dir As Direction) As Integer
+        Get
+            Return Strasse(dir)
+        End Get
+        Set(ByVal Value As Integer)
+            Strasse(dir) = Value
+        End Set
+    End Property
+    Default Public Property Anzahl_Wege_Himmelsrichtungen(ByVal dir As String) As Integer
+        Get
+            Return Strasse(dir)
+        End Get
+        Set(ByVal Value As Integer)
+            Strasse(dir) = Value
+        End Set
+    End Property
     Public Property Bruecke(ByVal dir As Direction) As Integer
         Get
             Return m_bridges(dir)

@@ -545,7 +545,7 @@ Partial Class Ruestungsmain
         Dim x, y As Integer
         Dim item As New Mapitem
         GFKFHelper.GetXY(gf, kf, x, y)
-        item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(x, y)
+        item = WELRIVIA_MAIN.GetInstance().m_mapHelper(x, y)
 
         'Minimap aktualisieren
         Dim bmp As New Bitmap(minimap.Width, minimap.Height)
@@ -652,42 +652,42 @@ Partial Class Ruestungsmain
 
             lastx = x - 1   'links vom aktuellen Feld
             lasty = y 'links vom aktuellen Feld
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x + 1   'rechts vom aktuellen Feld
             lasty = y 'rechts vom aktuellen Feld
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x   'über dem aktuellen Feld
             lasty = y - 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x + 1   'rechts über dem aktuellen Feld
             lasty = y - 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x   'unter dem aktuellen Feld
             lasty = y + 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x + 1   'rechts unter dem aktuellen Feld
             lasty = y + 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
@@ -695,42 +695,42 @@ Partial Class Ruestungsmain
 
             lastx = x - 1   'links vom aktuellen Feld
             lasty = y 'links vom aktuellen Feld
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x + 1   'rechts vom aktuellen Feld
             lasty = y 'rechts vom aktuellen Feld
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x   'über dem aktuellen Feld
             lasty = y - 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x - 1   'links über dem aktuellen Feld
             lasty = y - 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x   'unter dem aktuellen Feld
             lasty = y + 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If
 
             lastx = x - 1   'links unter dem aktuellen Feld
             lasty = y + 1
-            item = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(lastx, lasty)
+            item = WELRIVIA_MAIN.GetInstance().m_mapHelper(lastx, lasty)
             If item.GelaendeTyp = 1 Then
                 found = True
             End If

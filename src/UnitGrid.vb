@@ -363,7 +363,7 @@ Public Class UnitGrid
             ' Map scrolling and selection only follow selections made in the grid.
             If triggerByGrid Then
 
-                m = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(gf, kf)
+                m = WELRIVIA_MAIN.GetInstance().m_mapHelper(gf, kf)
                 ' Markiere Karte
 
                 If WELRIVIA_MAIN.GetInstance().m_map.Visible Then
@@ -402,7 +402,7 @@ Public Class UnitGrid
                         GFKFHelper.GetXY(s.GF_nach, s.KF_nach, gf, kf)
                     End If
 
-                    m = WELRIVIA_MAIN.GetInstance().m_mapHelper.Item(gf, kf)
+                    m = WELRIVIA_MAIN.GetInstance().m_mapHelper(gf, kf)
 
                     WELRIVIA_MAIN.GetInstance().Zugmarkierung(s)
                     WELRIVIA_MAIN.GetInstance().MyMapMouseClick(New Point(m.fx + 25, m.fy + 30), Nothing)

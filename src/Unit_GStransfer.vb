@@ -57,7 +57,7 @@ Public Class Unit_GStransfer
             End If
 
         Else
-            im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(x, y)
+            im = WELRIVIA_MAIN.GetInstance.m_mapHelper(x, y)
             If im.Ruestort > 0 Then Ruestortcheck.Checked = True
             If im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then Reichsgebietcheck.Checked = True
             im = Nothing
@@ -88,7 +88,7 @@ Public Class Unit_GStransfer
             r_y = y - 1
         End If
         im = New Mapitem
-        im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(r_x, r_y)
+        im = WELRIVIA_MAIN.GetInstance.m_mapHelper(r_x, r_y)
         If im.Ruestort > 0 And im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then result = True
 
         If y Mod 2 <> 1 Then
@@ -101,13 +101,13 @@ Public Class Unit_GStransfer
             r_x = x
         End If
         im = New Mapitem
-        im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(r_x, r_y)
+        im = WELRIVIA_MAIN.GetInstance.m_mapHelper(r_x, r_y)
         If im.Ruestort > 0 And im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then result = True
 
         r_x = x + 1
         r_y = y
         im = New Mapitem
-        im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(r_x, r_y)
+        im = WELRIVIA_MAIN.GetInstance.m_mapHelper(r_x, r_y)
         If im.Ruestort > 0 And im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then result = True
 
         If y Mod 2 <> 1 Then
@@ -120,7 +120,7 @@ Public Class Unit_GStransfer
             r_x = x
         End If
         im = New Mapitem
-        im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(r_x, r_y)
+        im = WELRIVIA_MAIN.GetInstance.m_mapHelper(r_x, r_y)
         If im.Ruestort > 0 And im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then result = True
 
         If y Mod 2 <> 1 Then
@@ -133,13 +133,13 @@ Public Class Unit_GStransfer
             r_y = y + 1
         End If
         im = New Mapitem
-        im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(r_x, r_y)
+        im = WELRIVIA_MAIN.GetInstance.m_mapHelper(r_x, r_y)
         If im.Ruestort > 0 And im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then result = True
 
         r_x = x - 1
         r_y = y
         im = New Mapitem
-        im = WELRIVIA_MAIN.GetInstance.m_mapHelper.FieldValue(r_x, r_y)
+        im = WELRIVIA_MAIN.GetInstance.m_mapHelper(r_x, r_y)
         If im.Ruestort > 0 And im.Reich = WELRIVIA_MAIN.GetInstance.ReichID Then result = True
 
         Return result

@@ -12,7 +12,7 @@ Public Class Unit_einschiffen
     Private Sub Unit_einschiffen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cboFlotten.Items.Clear()
         Dim r As New Reichitem
-        lblUnit.Text = String.Format("{0} {1}", m_src.nummer, getTablename(m_src.nummer))
+        lblUnit.Text = String.Format("{0} {1}", m_src.nummer, DBConnection.getTablename(m_src.nummer))
         If Not getflotten() Then
             cboFlotten.Select(0, 1)
             Close()
@@ -72,7 +72,7 @@ Public Class Unit_einschiffen
         End If
         Dim mi As Mapitem = WELRIVIA_MAIN.GetInstance.m_mapHelper(feldgf, feldkf)
         ' HS rises by 1 when get_Kai for the ship's direction is above 1, otherwise by 2.
-        If mi.get_Kai(si.richtung) > 1 Then
+        If mi.Kai(si.richtung) > 1 Then
             m_src.HS = m_src.HS + 1
         Else
             m_src.HS = m_src.HS + 2

@@ -103,7 +103,7 @@ Partial Public Class WELRIVIA_MAIN
         Dim x As Integer, y As Integer
         GFKFHelper.GetXY(gf, kf, x, y)
         Dim mi As New Mapitem
-        mi = m_mapHelper.getmapitembyXY(x, y)
+        mi = m_mapHelper(x, y)
         ' Coordinates with no map item are ignored and nothing is redrawn.
         If mi Is Nothing Then Exit Sub
         Select Case unitart.ToLower

@@ -17,7 +17,7 @@ Partial Public Class WELRIVIA_MAIN
     Private m_showminiselect_ext As Boolean = True
     Private m_alllandunitsaremoved As Boolean = False
 
-    Private m_dbcon As New DBConnection
+    Public m_dbcon As New DBConnection
     Private m_menuevisible As Boolean = True
     ''' <summary>
     ''' The field initializer runs before InitializeComponent in the constructor, so this uses the
@@ -25,14 +25,14 @@ Partial Public Class WELRIVIA_MAIN
     ''' </summary>
     Private m_transcolor As Color = Color.FromArgb(120, Me.BackColor.R, Me.BackColor.G, Me.BackColor.B)
 
-    Private monatsinfos As New monatsumrechnung
-    Private UnitHelper As New unitHelper
-    Private CharHelper As New CharHelper
-    Private ReichHelper As New ReichHelper
-    Private Bewegung As New Bewegung
+    Public monatsinfos As New monatsumrechnung
+    Public UnitHelper As New unitHelper
+    Public CharHelper As New CharHelper
+    Public ReichHelper As New ReichHelper
+    Public Bewegung As New Bewegung
     Private m_piratenflag As Integer = 0
 
-    Private Feindaufklaerung As New feindaufklaerungsHelper
+    Public Feindaufklaerung As New feindaufklaerungsHelper
     Public Schatzkammerlist As New SchatzkammerHelper
     Private m_ReichID As Integer = 0
     Public usersettinglist As New Usersettinghelper()

@@ -9,7 +9,7 @@ Imports System.Math
 Partial Public Class WELRIVIA_MAIN
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents m_timer As System.Windows.Forms.Timer
+    Private WithEvents m_timer As New System.Windows.Forms.Timer
 
     Public Property Phase() As Integer
         Get

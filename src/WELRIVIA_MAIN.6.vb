@@ -428,7 +428,7 @@ Partial Public Class WELRIVIA_MAIN
                 ' Even rows end at x = 98, odd rows run to x = 99; column 0 is never scanned.
                 If ((y And 1) = 0) And ((x = 99)) Then Exit For
 
-                With m_mapHelper.m_maps(x, y)
+                With m_mapHelper(x, y)
 
                     ' A click hits a field when it lies less than 32.5 pixels from the field's
                     ' centre at (fx + 27.5, fy + 31.5). Example: fx = 100, fy = 200 gives centre
@@ -440,7 +440,7 @@ Partial Public Class WELRIVIA_MAIN
                         m_actual_x = x
 
                         m_actual_y = y
-                        Return m_mapHelper.m_maps(x, y)
+                        Return m_mapHelper(x, y)
                     End If
 
                 End With
@@ -492,8 +492,8 @@ Partial Public Class WELRIVIA_MAIN
 
         Bewegung.GetField(himmelsrichtung, ziel_gf, ziel_kf)
 
-        ziel_feld = m_mapHelper.m_maps(ziel_gf, ziel_kf)
-        quell_feld = m_mapHelper.m_maps(gf_ziel, kf_ziel)
+        ziel_feld = m_mapHelper(ziel_gf, ziel_kf)
+        quell_feld = m_mapHelper(gf_ziel, kf_ziel)
 
         Dim wegerechtItem As New Reichitem
         Dim bp_gelaende As Integer = 0
@@ -515,7 +515,7 @@ Partial Public Class WELRIVIA_MAIN
                 Exit Sub
             End If
             istTeleportbewegung = True
-            ziel_feld = m_mapHelper.m_maps(TeleportpunktX, TeleportpunktY)
+            ziel_feld = m_mapHelper(TeleportpunktX, TeleportpunktY)
 
             ziel_gf = ziel_feld.X
             ziel_kf = ziel_feld.Y
@@ -692,8 +692,8 @@ Partial Public Class WELRIVIA_MAIN
             Dim nummer As Integer = unit.nummer
             Dim quellfeld As New Mapitem
             Dim zielfeld As New Mapitem
-            quellfeld = m_mapHelper.m_maps(gf_ziel, kf_ziel)
-            zielfeld = m_mapHelper.m_maps(ziel_gf, ziel_kf)
+            quellfeld = m_mapHelper(gf_ziel, kf_ziel)
+            zielfeld = m_mapHelper(ziel_gf, ziel_kf)
             ' Unit numbers pick the counter: 101–199, 201–299, 301–399, 401–499, 501–599, 601–699.
             ' Numbers on a full hundred match none and move no counter.
             If nummer > 100 And nummer < 200 Then
@@ -791,8 +791,8 @@ Partial Public Class WELRIVIA_MAIN
 
         Bewegung.GetField(himmelsrichtung, ziel_gf, ziel_kf)
 
-        ziel_feld = m_mapHelper.m_maps(ziel_gf, ziel_kf)
-        quell_feld = m_mapHelper.m_maps(gf_ziel, kf_ziel)
+        ziel_feld = m_mapHelper(ziel_gf, ziel_kf)
+        quell_feld = m_mapHelper(gf_ziel, kf_ziel)
 
         Dim wegerechtItem As New Reichitem
         Dim bp_gelaende As Integer = 0
@@ -824,7 +824,7 @@ Partial Public Class WELRIVIA_MAIN
                     Exit Sub
                 End If
                 istTeleportbewegung = True
-                ziel_feld = m_mapHelper.m_maps(TeleportpunktX, TeleportpunktY)
+                ziel_feld = m_mapHelper(TeleportpunktX, TeleportpunktY)
 
                 ziel_gf = ziel_feld.X
                 ziel_kf = ziel_feld.Y
@@ -997,8 +997,8 @@ Partial Public Class WELRIVIA_MAIN
             Dim nummer As Integer = [char].nummer
             Dim quellfeld As New Mapitem
             Dim zielfeld As New Mapitem
-            quellfeld = m_mapHelper.m_maps(gf_ziel, kf_ziel)
-            zielfeld = m_mapHelper.m_maps(ziel_gf, ziel_kf)
+            quellfeld = m_mapHelper(gf_ziel, kf_ziel)
+            zielfeld = m_mapHelper(ziel_gf, ziel_kf)
             If nummer > 100 And nummer < 200 Then
                 'Krieger
                 quellfeld.Krieger_eigen = quellfeld.Krieger_eigen - 1

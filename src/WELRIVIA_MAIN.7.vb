@@ -23,7 +23,7 @@ Partial Public Class WELRIVIA_MAIN
         Dim gg As Boolean
         Dim aktuell As New Mapitem
         Dim newreich As New Reichitem
-        aktuell = m_mapHelper.Getitem(x, y)
+        aktuell = m_mapHelper(x, y)
         Dim feldreichsname As String = Me.ReichHelper.getReichsname(aktuell.Reich)
         For Each newreich In Me.ReichHelper.List
             If newreich.Reichsname = feldreichsname And newreich.Referenzreich = WELRIVIA_MAIN.GetInstance.ReichsName Then

@@ -216,7 +216,7 @@ Partial Public Class WELRIVIA_MAIN
         If m_actualFigur > 0 Then
             ' The wait form is shown and painted before the recursive database queries, which can
             ' take a while.
-            Dim habeGeduld As New HabeGeduld
+            Dim habeGeduld As New BitteWarten
             habeGeduld.TopMost = True
             habeGeduld.Show()
             habeGeduld.Refresh()

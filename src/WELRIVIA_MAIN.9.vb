@@ -424,14 +424,14 @@ Partial Public Class WELRIVIA_MAIN
             ' Under 10 minutes the label turns yellow. Under 1 minute it turns red with white bold
             ' text.
             If minutesleft < 10 Then
-                lblCountDown.BackColor = Drawing.Color.LightGoldenrodYellow
+                lblCountDown.BackColor = System.Drawing.Color.LightGoldenrodYellow
                 If minutesleft < 1 Then
-                    lblCountDown.BackColor = Drawing.Color.OrangeRed
-                    lblCountDown.ForeColor = Drawing.Color.White
+                    lblCountDown.BackColor = System.Drawing.Color.OrangeRed
+                    lblCountDown.ForeColor = System.Drawing.Color.White
                     lblCountDown.Font = New Font(lblCountDown.Font, FontStyle.Bold)
                 End If
             Else
-                lblCountDown.BackColor = Drawing.Color.Transparent
+                lblCountDown.BackColor = System.Drawing.Color.Transparent
                 lblCountDown.Font = New Font(lblCountDown.Font, FontStyle.Regular)
             End If
 

@@ -68,13 +68,10 @@ Partial Public Class WELRIVIA_MAIN
     Private m_unitGrids As GridsUserControl
     Private m_advimages As Boolean
     Private m_actualFigur As Integer
-    Private bitteWarten As BitteWarten
+    Private bitteWarten As New BitteWarten
     Private m_toolTip As System.Windows.Forms.ToolTip
     Private loaded As Boolean
-    ''' <summary>
-    ''' This also starts as Nothing; create it before the first Add.
-    ''' </summary>
-    Private m_ZugMarkierungen As List(Of Mapitem)
+    Private m_ZugMarkierungen As New List(Of Mapitem)
     Private loadKarteneditorItems_loaded As Boolean
     ''' <summary>
     ''' Being a Private Const, this is visible only inside WELRIVIA_MAIN. The trailing c makes it a Char,

@@ -123,7 +123,7 @@ Partial Public Class WELRIVIA_MAIN
         dsMagWand.getlist()
         dsZD.getlist()
         For Each magwand2 In dsMagWand.list
-            Dim mapfeld As Mapitem = m_mapHelper.getItem(magwand2.x, magwand2.y)
+            Dim mapfeld As Mapitem = m_mapHelper(magwand2.x, magwand2.y)
             ' Only the six hex directions set a wall flag. Any other text leaves the field
             ' unchanged, but it is still redrawn.
             Select Case magwand2.Richtung
@@ -143,7 +143,7 @@ Partial Public Class WELRIVIA_MAIN
             m_drawingObject.UpdateMapItem(mapfeld)
         Next
         For Each zmagwand2 In dsZMagWand.list
-            Dim mapfeld As Mapitem = m_mapHelper.getItem(zmagwand2.x, zmagwand2.y)
+            Dim mapfeld As Mapitem = m_mapHelper(zmagwand2.x, zmagwand2.y)
             Select Case zmagwand2.Richtung
                 Case "NO"
                     mapfeld.zMagWand_NO = 1
@@ -162,7 +162,7 @@ Partial Public Class WELRIVIA_MAIN
         Next
         ' Only zone actions check for a missing field. A ZD outside the map is skipped.
         For Each ZD2 In dsZD.list
-            Dim mapfeld As Mapitem = m_mapHelper.getItem(ZD2.X, ZD2.Y)
+            Dim mapfeld As Mapitem = m_mapHelper(ZD2.X, ZD2.Y)
             If mapfeld IsNot Nothing Then
                 mapfeld.IsZD = True
                 m_drawingObject.UpdateMapItem(mapfeld)
@@ -234,7 +234,7 @@ Partial Public Class WELRIVIA_MAIN
         For Each item As tempitem_FK In dsfernkampf.list
             Dim mapfeld As New Mapitem
             ' The Mapitem created above is replaced by the result of getItem.
-            mapfeld = m_mapHelper.getItem(item.x, item.y)
+            mapfeld = m_mapHelper(item.x, item.y)
             mapfeld.IsFernkampf = True
             m_drawingObject.UpdateMapItem(mapfeld)
         Next
@@ -359,7 +359,7 @@ Partial Public Class WELRIVIA_MAIN
 
         If iui.GF_von > 0 Then
             GFKFHelper.GetXY(iui.GF_von, iui.KF_von, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             ' getItem may return Nothing for a field. It is still added, because setZugmaskierung
             ' skips Nothing entries.
             mapitemlist.Add(mapfeld)
@@ -369,134 +369,134 @@ Partial Public Class WELRIVIA_MAIN
         ' the slot is unused.
         If iui.x1 > 0 And iui.x1 < 9000 Then
             GFKFHelper.GetXY(iui.x1, iui.y1, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x2 > 0 And iui.x2 < 9000 Then
             GFKFHelper.GetXY(iui.x2, iui.y2, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x3 > 0 And iui.x3 < 9000 Then
             GFKFHelper.GetXY(iui.x3, iui.y3, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x4 > 0 And iui.x4 < 9000 Then
             GFKFHelper.GetXY(iui.x4, iui.y4, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x5 > 0 And iui.x5 < 9000 Then
             GFKFHelper.GetXY(iui.x5, iui.y5, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x6 > 0 And iui.x6 < 9000 Then
             GFKFHelper.GetXY(iui.x6, iui.y6, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x7 > 0 And iui.x7 < 9000 Then
             GFKFHelper.GetXY(iui.x7, iui.y7, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x8 > 0 And iui.x8 < 9000 Then
             GFKFHelper.GetXY(iui.x8, iui.y8, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x9 > 0 And iui.x9 < 9000 Then
             GFKFHelper.GetXY(iui.x9, iui.y9, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x10 > 0 And iui.x10 < 9000 Then
             GFKFHelper.GetXY(iui.x10, iui.y10, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x11 > 0 And iui.x11 < 9000 Then
             GFKFHelper.GetXY(iui.x11, iui.y11, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x12 > 0 And iui.x12 < 9000 Then
             GFKFHelper.GetXY(iui.x12, iui.y12, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
         If iui.x13 > 0 And iui.x13 < 9000 Then
             GFKFHelper.GetXY(iui.x13, iui.y13, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x14 > 0 And iui.x14 < 9000 Then
             GFKFHelper.GetXY(iui.x14, iui.y14, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x15 > 0 And iui.x15 < 9000 Then
             GFKFHelper.GetXY(iui.x15, iui.y15, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x16 > 0 And iui.x16 < 9000 Then
             GFKFHelper.GetXY(iui.x16, iui.y16, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x17 > 0 And iui.x17 < 9000 Then
             GFKFHelper.GetXY(iui.x17, iui.y17, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x18 > 0 And iui.x18 < 9000 Then
             GFKFHelper.GetXY(iui.x18, iui.y18, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x19 > 0 And iui.x19 < 9000 Then
             GFKFHelper.GetXY(iui.x19, iui.y19, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.GF_nach > 0 Then
             GFKFHelper.GetXY(iui.GF_nach, iui.KF_nach, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
@@ -517,70 +517,70 @@ Partial Public Class WELRIVIA_MAIN
 
         If iui.gf_von > 0 Then
             GFKFHelper.GetXY(iui.gf_von, iui.kf_von, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x1 > 0 And iui.x1 < 950 Then
             GFKFHelper.GetXY(iui.x1, iui.y1, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x2 > 0 And iui.x2 < 950 Then
             GFKFHelper.GetXY(iui.x2, iui.y2, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x3 > 0 And iui.x3 < 950 Then
             GFKFHelper.GetXY(iui.x3, iui.y3, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x4 > 0 And iui.x4 < 950 Then
             GFKFHelper.GetXY(iui.x4, iui.y4, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x5 > 0 And iui.x5 < 950 Then
             GFKFHelper.GetXY(iui.x5, iui.y5, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x6 > 0 And iui.x6 < 950 Then
             GFKFHelper.GetXY(iui.x6, iui.y6, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x7 > 0 And iui.x7 < 950 Then
             GFKFHelper.GetXY(iui.x7, iui.y7, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
         If iui.x8 > 0 And iui.x8 < 950 Then
             GFKFHelper.GetXY(iui.x8, iui.y8, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
 
 
         If iui.x9 > 0 And iui.x9 < 950 Then
             GFKFHelper.GetXY(iui.x9, iui.y9, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
         If iui.gf_nach > 0 Then
             GFKFHelper.GetXY(iui.gf_nach, iui.kf_nach, x, y)
-            mapfeld = m_mapHelper.getItem(x, y)
+            mapfeld = m_mapHelper(x, y)
             mapitemlist.Add(mapfeld)
         End If
         setZugmaskierung(mapitemlist)
@@ -636,7 +636,7 @@ Partial Public Class WELRIVIA_MAIN
 
         Dim g As Graphics
         Dim newmapitem As Mapitem
-        newmapitem = m_mapHelper.getItem(m_actual_x, m_actual_y)
+        newmapitem = m_mapHelper(m_actual_x, m_actual_y)
         g = Graphics.FromImage(newmapitem.GetStatusPicture)
 
         g.DrawImage(My.Resources.img_gebiete.Feldmarke, 0, 0)
@@ -651,7 +651,7 @@ Partial Public Class WELRIVIA_MAIN
         If m_Isset_activefield = True Then
             Dim g As Graphics
             Dim mapfeld As Mapitem
-            mapfeld = m_mapHelper.getItem(m_actual_x, m_actual_y)
+            mapfeld = m_mapHelper(m_actual_x, m_actual_y)
             ' If the field no longer exists, the method exits early and the flag stays True.
             If mapfeld Is Nothing Then
                 Exit Sub
@@ -674,7 +674,7 @@ Partial Public Class WELRIVIA_MAIN
         m_actual_x = x
         m_actual_y = y
 
-        mapfeld = m_mapHelper.getItem(x, y)
+        mapfeld = m_mapHelper(x, y)
         If GetInstance.m_map.Visible = True Then
             ' The position (0,0) skips scrolling, but the field is still marked.
             If x <> 0 OrElse y <> 0 Then

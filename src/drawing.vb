@@ -20,7 +20,7 @@ Public Class drawing
     Public Sub New(ByVal map As myGameField, ByVal dsMap As Databoss, ByVal connection As DBConnection)
         m_map = map
         m_map_data = dsMap
-        m_helper = maphelper.get_Instance(m_map_data)
+        m_helper = maphelper.Instance(m_map_data)
     End Sub
     Public ReadOnly Property mapHelper As maphelper
         Get
