@@ -42,7 +42,6 @@ Public Class DataTests
 
         field("NO") = 30
         maphelper.Instance(karte).saveIteminDS(field, karte)
-        karte.Update()
         Using reread As Databoss = DBConnection.getdataWithFilter("Karte", "WHERE x = 10 AND y = 5")
             Assert.Equal(30, CInt(reread.Table.Rows(0)("Strasse_NO")))
             Assert.Equal(60, CInt(reread.Table.Rows(0)("Strasse_O")))
