@@ -103,7 +103,7 @@ Public Class CharGrid
         ' Nummer sits at index 1 behind the hidden id column, so once the indices are stored,
         ' every later call returns here.
         If (Nummer_Index > 0) Then Exit Sub
-        Nummer_Index = m_chars.Columns("Nummer").Index
+        Nummer_Index = m_chars.Columns("nummer").Index
         GF_nach_Index = m_chars.Columns("GF_nach").Index
         GP_ges_Index = m_chars.Columns("GP_ges").Index
         m_chars.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None

@@ -680,7 +680,7 @@ Partial Class UnitGrid
         Me.X10.DataPropertyName = "X10"
         Me.X10.HeaderText = "GF 10"
         Me.X10.MinimumWidth = 8
-        Me.X10.Name = "X10"
+        Me.X10.Name = "x10"
         Me.X10.ReadOnly = True
         Me.X10.Width = 35
         '
@@ -689,7 +689,7 @@ Partial Class UnitGrid
         Me.Y10.DataPropertyName = "Y10"
         Me.Y10.HeaderText = "KF 10"
         Me.Y10.MinimumWidth = 8
-        Me.Y10.Name = "Y10"
+        Me.Y10.Name = "y10"
         Me.Y10.ReadOnly = True
         Me.Y10.Width = 35
         '

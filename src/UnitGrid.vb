@@ -73,9 +73,9 @@ Public Class UnitGrid
         ' ID is column 0, so nummer's index is 1 after the first call. Later calls then exit here,
         ' and the cached indexes stay fixed for the grid's lifetime.
         If (Nummer_Index > 0) Then Exit Sub
-        ' Column lookup by name ignores case, so "Nummer" finds the "nummer" column. The same
-        ' applies to "bp", "gs" and "x10" in RefreshUnitGrid.
-        Nummer_Index = m_unit.Columns("Nummer").Index
+        ' Cells ignore case in their name lookup, Columns do not under Mono: "nummer" is the
+        ' column's name as the designer gives it.
+        Nummer_Index = m_unit.Columns("nummer").Index
         GF_nach_Index = m_unit.Columns("GF_nach").Index
         m_unit.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
 

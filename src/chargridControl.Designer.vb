@@ -404,7 +404,7 @@ Partial Class CharGrid
         Me.X2.DataPropertyName = "x2"
         Me.X2.HeaderText = "GF 2"
         Me.X2.MinimumWidth = 8
-        Me.X2.Name = "X2"
+        Me.X2.Name = "x2"
         Me.X2.ReadOnly = True
         Me.X2.Width = 35
         '
@@ -413,7 +413,7 @@ Partial Class CharGrid
         Me.Y2.DataPropertyName = "y2"
         Me.Y2.HeaderText = "KF 2"
         Me.Y2.MinimumWidth = 8
-        Me.Y2.Name = "Y2"
+        Me.Y2.Name = "y2"
         Me.Y2.ReadOnly = True
         Me.Y2.Width = 35
         '

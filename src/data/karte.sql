@@ -1,4 +1,4 @@
--- Map database (Config.dat: Kartenpath), flag K. Table Karte: 99 x 93 hex fields (x 0..98, y 0..92;
+-- Map database (Config.dat: Kartenpath), flag K. Table Karte: 100 x 94 hex fields (x 0..99, y 0..93, the range the map scans;
 -- odd rows are not shifted, see Bewegung.GetField). maphelper.MapFieldIndex resolves every
 -- column below by name.
 -- Game coordinates of the sample: 4 x 4 fields form one Grossfeld,
@@ -43,8 +43,8 @@ CREATE UNIQUE INDEX ux_Karte_gfkf ON Karte(gf, kf);
 -- forest, desert, swamp, hills with mountains inside. Realms: 1 Theostelos x 4..11 / y 4..11,
 -- 2 Yaromo x 20..27 / y 4..11, 3 Oernsgard x 4..11 / y 20..27.
 INSERT INTO Karte (x, y, gf, kf, Gelaendetyp, Reich)
-WITH RECURSIVE xs(x) AS (SELECT 0 UNION ALL SELECT x + 1 FROM xs WHERE x < 98),
-               ys(y) AS (SELECT 0 UNION ALL SELECT y + 1 FROM ys WHERE y < 92)
+WITH RECURSIVE xs(x) AS (SELECT 0 UNION ALL SELECT x + 1 FROM xs WHERE x < 99),
+               ys(y) AS (SELECT 0 UNION ALL SELECT y + 1 FROM ys WHERE y < 93)
 SELECT x, y, 1 + (y / 4) * 25 + (x / 4), 2 + (y % 4) * 4 + (x % 4),
        CASE WHEN x >= 60 OR y >= 60                               THEN 8   -- Tiefsee
             WHEN x < 4 OR y < 2 OR x > 37 OR y > 33               THEN 1   -- Wasser

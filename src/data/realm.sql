@@ -24,7 +24,7 @@ CREATE TABLE Settings (
 
 CREATE TABLE Krieger (
   nummer             INT PRIMARY KEY NOT NULL,
-  staerke            INT NOT NULL DEFAULT 0,
+  Staerke            INT NOT NULL DEFAULT 0,
   staerke_alt        INT NOT NULL DEFAULT 0,
   HF                 INT NOT NULL DEFAULT 0,
   HF_alt             INT NOT NULL DEFAULT 0,
@@ -54,7 +54,7 @@ CREATE TABLE Krieger (
 
 CREATE TABLE Reiter (
   nummer             INT PRIMARY KEY NOT NULL,
-  staerke            INT NOT NULL DEFAULT 0,
+  Staerke            INT NOT NULL DEFAULT 0,
   staerke_alt        INT NOT NULL DEFAULT 0,
   HF                 INT NOT NULL DEFAULT 0,
   HF_alt             INT NOT NULL DEFAULT 0,
@@ -84,7 +84,7 @@ CREATE TABLE Reiter (
 
 CREATE TABLE Schiffe (
   nummer             INT PRIMARY KEY NOT NULL,
-  staerke            INT NOT NULL DEFAULT 0,
+  Staerke            INT NOT NULL DEFAULT 0,
   staerke_alt        INT NOT NULL DEFAULT 0,
   HF                 INT NOT NULL DEFAULT 0,
   HF_alt             INT NOT NULL DEFAULT 0,
@@ -114,7 +114,7 @@ CREATE TABLE Schiffe (
 
 CREATE TABLE Kreaturen (
   nummer             INT PRIMARY KEY NOT NULL,
-  staerke            INT NOT NULL DEFAULT 0,
+  Staerke            INT NOT NULL DEFAULT 0,
   staerke_alt        INT NOT NULL DEFAULT 0,
   HF                 INT NOT NULL DEFAULT 0,
   HF_alt             INT NOT NULL DEFAULT 0,
