@@ -439,6 +439,8 @@ Public Class Start
 
             ' The start form is hidden, not closed, while the shared main window instance is
             ' shown.
+            ' ShowInTaskbar recreates the window; under Mono a hidden one would show again.
+            Me.ShowInTaskbar = False
             Me.Visible = False
             Dim main As WELRIVIA_MAIN = WELRIVIA_MAIN.GetInstance
             ' The main window receives this same ZugInfo instance.
@@ -449,7 +451,6 @@ Public Class Start
             'Erweiterungen
             main.AdvImages = extmode.Checked
             main.Show()
-            Me.ShowInTaskbar = False
         Catch ex As Exception
             MessageBox.Show("Fehler beim Programmstart." & Chr(13) & Chr(10) & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
