@@ -168,12 +168,12 @@ Public Class DBConnection
         End Using
 
         ' Datenbank Pfad Checken
-        Dim filepath As String = m_constants.reichDBpath & Start.Monat & "\" & reichsname & ".mdb"
+        Dim filepath As String = m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & reichsname & ".mdb"
         Dim m_dbinfo As New FileInfo(filepath)
         If Not m_dbinfo.Exists Then
             ' If the current month's file is missing, the previous month's folder is used. The
             ' data may then be one turn old.
-            filepath = m_constants.reichDBpath & Start.Monat - 1 & "\" & reichsname & ".mdb"
+            filepath = m_constants.reichDBpath & Start.Monat - 1 & Path.DirectorySeparatorChar & reichsname & ".mdb"
             m_dbinfo = New FileInfo(filepath)
             If (Not m_dbinfo.Exists) Then
                 MessageBox.Show(String.Format("Es konnte keine Datenbank für das Reich {0} gefunden werden. Bitte überprüfe die Datenbankeinstellungen und ob die Datenbank für diesen Zug bereits existiert.", reichsname), "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -226,10 +226,10 @@ Public Class DBConnection
         End Using
 
         ' Datenbank Pfad Checken
-        Dim filepath As String = m_constants.reichDBpath & Start.Monat & "\" & Reichsname & ".mdb"
+        Dim filepath As String = m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Reichsname & ".mdb"
         Dim m_dbinfo As New FileInfo(filepath)
         If Not m_dbinfo.Exists Then
-            filepath = m_constants.reichDBpath & Start.Monat - 1 & "\" & Reichsname & ".mdb"
+            filepath = m_constants.reichDBpath & Start.Monat - 1 & Path.DirectorySeparatorChar & Reichsname & ".mdb"
             m_dbinfo = New FileInfo(filepath)
             If (Not m_dbinfo.Exists) Then
                 MessageBox.Show(String.Format("Es konnte keine Datenbank für das Reich {0} gefunden werden. Bitte überprüfe die Datenbankeinstellungen und ob die Datenbank für diesen Zug bereits existiert.", Reichsname), "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)

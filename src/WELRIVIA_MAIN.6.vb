@@ -171,9 +171,9 @@ Partial Public Class WELRIVIA_MAIN
 
                 getBauwerkString(Actual_Field.Wall, "Wälle: ", weiteres)
 
-                getBauwerkString(Actual_Field.Wall, "Brücken: ", weiteres)
+                getBauwerkString(Actual_Field.Bruecke, "Brücken: ", weiteres)
 
-                getBauwerkString(Actual_Field.Wall, "Strassen: ", weiteres)
+                getBauwerkString(Actual_Field.Strasse, "Strassen: ", weiteres)
 
 
                 If Actual_Field.IsZD Then

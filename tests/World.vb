@@ -24,4 +24,28 @@ Friend Module World
         End If
         Return m_folder
     End Function
+
+    ''' <summary>
+    ''' The colour of the password panel when the login was clicked (green: password accepted).
+    ''' </summary>
+    Public Property PanelColourAtLogin As System.Drawing.Color
+
+    ''' <summary>
+    ''' Logs in once, as a player does on the Start window (realm Theostelos, month 1, its
+    ''' password), and gives the main window, which the program keeps as a single instance.
+    ''' </summary>
+    Public Function MainWindow() As WELRIVIA_MAIN
+        Build()
+        If PanelColourAtLogin.IsEmpty Then
+            DBConnection.ReichConStr = Nothing
+            Dim start As Start = WELRIVIA.NET.My.MyProject.Forms.Start
+            start.Show()
+            start.reich.SelectedItem = "Theostelos"
+            start.cboMonat.SelectedIndex = 0
+            start.password.Text = "<DB_PASSWORD>"
+            PanelColourAtLogin = start.Panel1.BackColor
+            start.btn_start.PerformClick()
+        End If
+        Return WELRIVIA_MAIN.GetInstance()
+    End Function
 End Module
