@@ -26,7 +26,7 @@ Public Class AI_BS
 
         m_ds = DBConnection.getdata("AI_BS")
 
-        m_databinding = New BindingSource(m_ds, m_ds.Table.TableName)
+        m_databinding = New BindingSource(m_ds.Table.DataSet, m_ds.Table.TableName)
 
         ' Clearing the source first makes the grid drop any earlier binding before the new one is
         ' set.
