@@ -26,8 +26,6 @@ Partial Class Feldauswahl
         '
         'Feldauswahl
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(144.0!, 144.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.White
         Me.DoubleBuffered = True
         Me.Name = "Feldauswahl"

@@ -439,8 +439,11 @@ Public Class Start
 
             ' The start form is hidden, not closed, while the shared main window instance is
             ' shown.
-            ' ShowInTaskbar recreates the window; under Mono a hidden one would show again.
+            ' ShowInTaskbar recreates the window; under Mono a hidden one would show again, and
+            ' the new one would lose the place the user moved it to, which the window state keeps.
+            Dim bounds As Rectangle = Me.Bounds
             Me.ShowInTaskbar = False
+            Me.Bounds = bounds
             Me.Visible = False
             Dim main As WELRIVIA_MAIN = WELRIVIA_MAIN.GetInstance
             ' The main window receives this same ZugInfo instance.

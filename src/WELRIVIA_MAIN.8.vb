@@ -394,11 +394,11 @@ Partial Public Class WELRIVIA_MAIN
                         UnitHelper.additem(unititem1)
                     End If
 
-                    Dim charitem1 As charitem = getInstance.CharHelper.getitem(0)
+                    Dim charitem1 As charitem = getInstance.CharHelper.list.FirstOrDefault()
                     If charitem1 IsNot Nothing Then
                         getInstance.CharHelper.clearList()
+                        getInstance.CharHelper.additem(charitem1)
                     End If
-                    getInstance.CharHelper.additem(charitem1)
                 End If
             End Using
         End If

@@ -14,6 +14,7 @@ Public Class charitem
     Public Property gp_akt As Integer
     Public Property GP_ges_alt As Integer
     Public Property gp_akt_alt As Integer
+    Public Property GP_Aktuell As Integer
     Public Property gf_von As Integer
     Public Property kf_von As Integer
     Public Property gf_nach As Integer
