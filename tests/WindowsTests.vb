@@ -127,6 +127,7 @@ Public Class WindowsTests
             ' Moved, then hidden by the login, closed at the end of the run: the place is stored.
             Using first As New Start()
                 first.Show()
+                Application.DoEvents()
                 first.Location = New Point(250, 150)
                 Application.DoEvents()
                 first.reich.SelectedItem = "Theostelos"
