@@ -2,8 +2,8 @@ Imports System.Drawing.Drawing2D
 
 ''' <summary>
 ''' Field picker of the Zauber_* dialogs. It draws the centre field and its hex neighbourhood up
-''' to a distance, each field labelled gf/kf, and lets the user click one. The layout follows the
-''' map: columns 58 map pixels apart, rows 49.5, even rows shifted right by 29 (see maphelper).
+''' to a distance, each field labelled gf/kf, and lets the user click one. The fields lie where
+''' the map draws them (fx/fy, set by maphelper.Init); columns are 58 map pixels apart.
 ''' </summary>
 Public Class Feldauswahl
 
@@ -86,12 +86,12 @@ Public Class Feldauswahl
         scale = 1.0!
         If felder.Count = 0 Then Return result
 
-        Dim mx As Single = MapX(m_zentrum.destination)
-        Dim my As Single = MapY(m_zentrum.destination)
+        Dim mx As Single = m_zentrum.destination.fx
+        Dim my As Single = m_zentrum.destination.fy
         Dim maxX As Single = 0, maxY As Single = 0
         For Each f As Nachbar In felder
-            maxX = Math.Max(maxX, Math.Abs(MapX(f.destination) - mx))
-            maxY = Math.Max(maxY, Math.Abs(MapY(f.destination) - my))
+            maxX = Math.Max(maxX, Math.Abs(f.destination.fx - mx))
+            maxY = Math.Max(maxY, Math.Abs(f.destination.fy - my))
         Next
         maxX += 29.0!
         maxY += HexRadius
@@ -102,20 +102,9 @@ Public Class Feldauswahl
         Dim cx As Single = rect.Left + rect.Width / 2.0!
         Dim cy As Single = rect.Top + rect.Height / 2.0!
         For Each f As Nachbar In felder
-            result(f) = New PointF(cx + (MapX(f.destination) - mx) * scale, cy + (MapY(f.destination) - my) * scale)
+            result(f) = New PointF(cx + (f.destination.fx - mx) * scale, cy + (f.destination.fy - my) * scale)
         Next
         Return result
-    End Function
-
-    Private Shared Function MapX(ByVal mi As Mapitem) As Single
-        If (mi.Y And 1) = 0 Then
-            Return mi.X * 58.0! + 29.0!
-        End If
-        Return mi.X * 58.0!
-    End Function
-
-    Private Shared Function MapY(ByVal mi As Mapitem) As Single
-        Return mi.Y * 49.5!
     End Function
 
     ''' <summary>
