@@ -10,24 +10,6 @@ Public Class WindowsTests
         World.Build()
     End Sub
 
-    ''' <summary>
-    ''' Runs open, which shows a dialog of type T modally; read gets the dialog once it is visible,
-    ''' then the dialog is closed.
-    ''' </summary>
-    Private Shared Sub WhileModal(Of T As Form)(ByVal open As Action, ByVal read As Action(Of T))
-        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
-            AddHandler timer.Tick, Sub()
-                                       Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                       If dlg Is Nothing OrElse Not dlg.Visible Then Return
-                                       timer.Stop()
-                                       read(dlg)
-                                       dlg.Close()
-                                   End Sub
-            timer.Start()
-            open()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub MenuTogglesTheGridsIntoTheirWindowAndBack()
         Dim main As WELRIVIA_MAIN = World.MainWindow()

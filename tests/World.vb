@@ -48,4 +48,42 @@ Friend Module World
         End If
         Return WELRIVIA_MAIN.GetInstance()
     End Function
+
+    ''' <summary>
+    ''' Runs open, which shows a dialog of type T modally; read gets the dialog once it is visible,
+    ''' then the dialog is closed.
+    ''' </summary>
+    Public Sub WhileModal(Of T As Form)(ByVal open As Action, ByVal read As Action(Of T))
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                       If dlg Is Nothing OrElse Not dlg.Visible Then Return
+                                       timer.Stop()
+                                       read(dlg)
+                                       dlg.Close()
+                                   End Sub
+            timer.Start()
+            open()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Runs open and answers each message box it shows, in turn, with the next of answers (the last
+    ''' one again when they run out). Gives the texts of the boxes, "caption: message" each.
+    ''' </summary>
+    Public Function Answering(ByVal open As Action, ByVal ParamArray answers As DialogResult()) As List(Of String)
+        Dim texts As New List(Of String)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+                                           Dim message As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                                           texts.Add(box.Text & ": " & CStr(message.GetValue(box)))
+                                           box.DialogResult = answers(Math.Min(texts.Count, answers.Length) - 1)
+                                       Next
+                                   End Sub
+            timer.Start()
+            open()
+        End Using
+        Return texts
+    End Function
 End Module
