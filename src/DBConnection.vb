@@ -995,10 +995,10 @@ Public Class DBConnection
             Directory.CreateDirectory(m_constants.reichDBpath & Start.Monat)
         End If
 
-        Dim m_dbinfo As New FileInfo(m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+        Dim m_dbinfo As New FileInfo(m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
         If m_dbinfo.Exists Then
             If MessageBox.Show("Die Datenbank für Zug :" & Start.Monat & vbNewLine & "Existiert bereits, soll diese überschrieben werden ?", "Hinweis", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-                File.Delete(m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+                File.Delete(m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
             Else
                 Exit Sub
             End If
@@ -1007,7 +1007,7 @@ Public Class DBConnection
         Using zip As ZipFile = ZipFile.Read(filename)
             zip.Password = "<ZIP_PASSWORD>"
             zip.Encryption = EncryptionAlgorithm.WinZipAes256
-            ExtractAllWithinFolder(zip, "C:\WELRIVIA.NET_Spielleitung\")
+            ExtractAllWithinFolder(zip, m_constants.WELRIVIAPath)
 
         End Using
 
@@ -1039,14 +1039,14 @@ Public Class DBConnection
 
     ''' <summary>
     ''' Extracts first and asks about overwriting afterwards. Declining leaves the extracted
-    ''' files in the fixed folder, but the realm file is not replaced.
+    ''' files in ZipRueckgabePath, but the realm file is not replaced.
     ''' </summary>
     Public Sub ExtractKorrekturData(ByVal filename As String)
 
         Using zip As ZipFile = ZipFile.Read(filename)
             zip.Password = "<ZIP_PASSWORD>"
             zip.Encryption = EncryptionAlgorithm.WinZipAes256
-            ExtractAllWithinFolder(zip, "C:\WELRIVIA.NET_Spielleitung\")
+            ExtractAllWithinFolder(zip, m_constants.ZipRueckgabePath)
 
         End Using
 
@@ -1054,22 +1054,22 @@ Public Class DBConnection
             Directory.CreateDirectory(m_constants.reichDBpath & Start.Monat)
         End If
 
-        Dim m_dbinfo As New FileInfo(m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+        Dim m_dbinfo As New FileInfo(m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
         If m_dbinfo.Exists Then
             If MessageBox.Show("Die Datenbank für Zug :" & Start.Monat & vbNewLine & "Existiert bereits, soll diese überschrieben werden ?", "Hinweis", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-                File.Delete(m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+                File.Delete(m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
             Else
                 Exit Sub
             End If
         End If
-        ' The source path is fixed and built from Start.Monat. The archive must contain the
-        ' realm file at exactly that relative location.
-        File.Copy("C:\WELRIVIA.NET_Spielleitung\WELRIVIA.NET\_DATA\Zugdaten\" & Start.Monat & "\" & Start.DBName & ".mdb", m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+        ' The source is built from Start.Monat. The archive must contain the realm file at its
+        ' reichDBpath location, which is where zipData stores it.
+        File.Copy(m_constants.ZipRueckgabePath & m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb", m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
     End Sub
 
 
     ''' <summary>
-    ''' Extracts at the drive root, so archive entries land at the folder paths they were stored
+    ''' Extracts in WELRIVIAPath, so archive entries land at the folder paths they were stored
     ''' under.
     ''' </summary>
     Public Sub ExtractDataBasics(ByVal filename As String)
@@ -1079,10 +1079,10 @@ Public Class DBConnection
             Directory.CreateDirectory(m_constants.reichDBpath & Start.Monat)
         End If
 
-        Dim m_dbinfo As New FileInfo(m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+        Dim m_dbinfo As New FileInfo(m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
         If m_dbinfo.Exists Then
             If MessageBox.Show("Die Datenbank für Zug :" & Start.Monat & vbNewLine & "Existiert bereits, soll diese überschrieben werden ?", "Hinweis", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-                File.Delete(m_constants.reichDBpath & Start.Monat & "\" & Start.DBName & ".mdb")
+                File.Delete(m_constants.reichDBpath & Start.Monat & Path.DirectorySeparatorChar & Start.DBName & ".mdb")
             Else
                 Exit Sub
             End If
@@ -1092,7 +1092,7 @@ Public Class DBConnection
         Using zip As ZipFile = ZipFile.Read(filename)
             zip.Password = "<ZIP_PASSWORD>"
             zip.Encryption = EncryptionAlgorithm.WinZipAes256
-            ExtractAllWithinFolder(zip, "C:\")
+            ExtractAllWithinFolder(zip, m_constants.WELRIVIAPath)
             MsgBox("Beendet")
         End Using
 
