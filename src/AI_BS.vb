@@ -40,10 +40,11 @@ Public Class AI_BS
     End Sub
 
     ''' <summary>
-    ''' Edits are committed at grid, binding source and row level before m_ds.Update, so each
-    ''' validated cell is saved with the value just typed.
+    ''' Runs when a cell's edit ends (under Mono CellValidated comes before the cell takes the typed
+    ''' value, and EndEdit raises it again). Edits are committed at grid, binding source and row
+    ''' level before m_ds.Update, so each edited cell is saved once with the value just typed.
     ''' </summary>
-    Private Sub m_grid_CellValidated(sender As Object, e As DataGridViewCellEventArgs) Handles m_grid.CellValidated
+    Private Sub m_grid_CellValidated(sender As Object, e As DataGridViewCellEventArgs) Handles m_grid.CellEndEdit
         m_grid.EndEdit()
         Dim bindingsource As BindingSource = TryCast(m_grid.DataSource, BindingSource)
         If bindingsource IsNot Nothing Then

@@ -5,6 +5,9 @@ Public Class CheckTruppen
     End Sub
 
     Private Sub CheckTruppen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        For Each box As TextBox In {k, n_k, r, n_r, s, n_s, hf, n_hf, lk, n_lk, sk, n_sk, p, n_p, gs, n_gs, besgs, n_besGs}
+            box.Text = "0"
+        Next
         For Each tbl As DataTable In WELRIVIA_MAIN.GetInstance().UnitHelper.UnitDS.AllTables()
             For Each row As DataRow In tbl.Rows
                 ' Strength is summed only from the table with the matching name, but the columns

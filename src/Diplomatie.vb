@@ -26,6 +26,18 @@ Public Class Diplomatie
     Private Sub init()
         m_ds = DBConnection.getdata("Reich_crossref")
         m_dsmydiplomacy = DBConnection.getdata("Diplomatiechange")
+        ' The rights are stored as 0/1, but a check box cell under Mono ticks only a Boolean value,
+        ' so both tables hold them as Boolean in memory; the adapter still writes 0/1.
+        For Each tabelle As DataTable In {m_ds.Table, m_dsmydiplomacy.Table}
+            Dim rechte As DataTable = tabelle.Clone()
+            For Each spalte As String In {"Wegerecht", "Wegerecht_von", "Kuestenrecht", "Kuestenrecht_von"}
+                rechte.Columns(spalte).DataType = GetType(Boolean)
+            Next
+            rechte.Load(tabelle.CreateDataReader())
+            Dim daten As DataSet = tabelle.DataSet
+            daten.Tables.Remove(tabelle)
+            daten.Tables.Add(rechte)
+        Next
         m_databinding = New BindingSource(m_ds.Table.DataSet, m_ds.Table.TableName)
         REM binding aufbauen
         m_databindingMyd = New BindingSource(m_dsmydiplomacy.Table.DataSet, m_dsmydiplomacy.Table.TableName)

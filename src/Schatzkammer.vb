@@ -32,4 +32,9 @@ Public Class Schatzkammer
         Dim frm As New Schenkung
         frm.ShowDialog()
     End Sub
+
+    Private Sub btn_bilanzaufrufen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_bilanzaufrufen.Click
+        Dim frm As New Bilanz
+        frm.ShowDialog()
+    End Sub
 End Class

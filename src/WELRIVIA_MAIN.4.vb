@@ -29,6 +29,7 @@ Partial Public Class WELRIVIA_MAIN
             m_dbcon.deleteTableinDB("Feindaufklaerung")
             m_dbcon.resetTableinkrement("Feindaufklaerung")
             Feindaufklaerung.readDat()
+            Feindaufklaerung.feindaufklaerungsDS = DBConnection.getdata("Feindaufklaerung")
         End If
 
         ' Short pause and DoEvents let the wait dialog repaint before the list loads.

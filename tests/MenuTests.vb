@@ -1,0 +1,121 @@
+Imports System.Drawing
+Imports WELRIVIA.NET
+
+''' <summary>
+''' Jobs of the main window's menus (issue 14): treasury and balance sheet, diplomacy, fixed
+''' armies, troop check and conflicts, each reached from its menu item after the login.
+''' </summary>
+Public Class MenuTests
+    Public Sub New()
+        World.Build()
+    End Sub
+
+    Private Shared Function Summe(ByVal tabelle As String, ByVal spalte As String) As Integer
+        Return CInt(World.MainWindow().UnitHelper.UnitDS.Tables(tabelle).Compute("Sum(" & spalte & ")", ""))
+    End Function
+
+    <Fact>
+    Public Sub TreasuryButtonOpensTheBalanceSheet()
+        Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Dim hf As String = Nothing, krieger As String = Nothing
+        WhileModal(Of Schatzkammer)(Sub() main.SchatzkammerToolStripMenuItem.PerformClick(),
+                                    Sub(kammer) WhileModal(Of Bilanz)(Sub() kammer.btn_bilanzaufrufen.PerformClick(),
+                                                                      Sub(bilanz)
+                                                                          hf = bilanz.HF_Ges.Text
+                                                                          krieger = bilanz.k_staerke.Text
+                                                                      End Sub))
+        Assert.Equal(CStr(Summe("Krieger", "HF") + Summe("Reiter", "HF") + Summe("Schiffe", "HF")), hf)
+        Assert.Equal(CStr(Summe("Krieger", "Staerke")), krieger)
+    End Sub
+
+    <Fact>
+    Public Sub DiplomacyTicksStoredRightsAndSavesAChangedOne()
+        Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Dim yaromo As Object = Nothing
+        ' Yaromo (Nummer 2) has the right of way stored as 1, Oernsgard (Nummer 3) as 0.
+        Dim boxes As List(Of String) = Answering(
+            Sub() WhileModal(Of Diplomatie)(Sub() main.m_menuediplomatie.PerformClick(),
+                                            Sub(dlg)
+                                                Dim zeilen As List(Of DataGridViewRow) = dlg.m_gridmydiplomacy.Rows.Cast(Of DataGridViewRow)().ToList()
+                                                yaromo = zeilen.First(Function(z) CInt(z.Cells(0).Value) = 2).Cells(3).Value
+                                                Dim zelle As DataGridViewCell = zeilen.First(Function(z) CInt(z.Cells(0).Value) = 3).Cells(3)
+                                                dlg.m_gridmydiplomacy.CurrentCell = zelle
+                                                zelle.Value = True
+                                                dlg.btn_action.PerformClick()
+                                            End Sub), DialogResult.OK)
+        Dim gespeichert As Databoss = DBConnection.getdataWithFilter("Diplomatiechange", "WHERE Nummer = 3")
+        Try
+            Assert.Empty(boxes)
+            ' A check box cell under Mono draws its tick only for the Boolean True.
+            Assert.Equal(True, yaromo)
+            Assert.Equal(1, gespeichert.Table.Rows(0)("Wegerecht"))
+        Finally
+            gespeichert.Table.Rows(0)("Wegerecht") = 0
+            gespeichert.Update()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub FixedArmyTypedIntoTheGridIsStoredOnceWithoutABox()
+        Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Dim boxes As List(Of String) = Answering(
+            Sub() WhileModal(Of AI_BS)(Sub() main.FestStationierteHeereToolStripMenuItem.PerformClick(),
+                                       Sub(dlg)
+                                           dlg.m_grid.CurrentCell = dlg.m_grid.Rows(dlg.m_grid.NewRowIndex).Cells(0)
+                                           dlg.m_grid.BeginEdit(True)
+                                           dlg.m_grid.EditingControl.Text = "102"
+                                           dlg.m_grid.EndEdit()
+                                       End Sub), DialogResult.OK)
+        Try
+            Assert.Empty(boxes)
+            Assert.Equal(1, DBConnection.getdataWithFilter("AI_BS", "WHERE nummer = 102").Table.Rows.Count)
+        Finally
+            main.m_dbcon.deleteTableinDB("AI_BS", "WHERE nummer = 102")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TroopCheckShowsTheTotalsOfTheRealmsUnits()
+        Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Dim alt As String = Nothing, neu As String = Nothing, hf As String = Nothing, farbe As Color
+        WhileModal(Of CheckTruppen)(Sub() main.PrüfeTruppenstärkeToolStripMenuItem.PerformClick(),
+                                    Sub(dlg)
+                                        alt = dlg.k.Text
+                                        neu = dlg.n_k.Text
+                                        hf = dlg.hf.Text
+                                        farbe = dlg.k.BackColor
+                                    End Sub)
+        Assert.Equal(CStr(Summe("Krieger", "staerke_alt")), alt)
+        Assert.Equal(CStr(Summe("Krieger", "staerke")), neu)
+        Assert.Equal(CStr(main.UnitHelper.UnitDS.AllTables().Sum(Function(t) CInt(t.Compute("Sum(hf_alt)", "")))), hf)
+        Assert.Equal(If(alt = neu, Color.LightGreen, Color.LightCoral), farbe)
+    End Sub
+    <Fact>
+    Public Sub ConflictsListAnEnemyArmyOnTheTargetAfterANewEnemyFile()
+        Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Dim datei As String = myConstants.Instance.Feindaufklaerungspath
+        Dim zeit As DateTime = IO.File.GetLastWriteTime(datei)
+        Dim inhalt As Byte() = IO.File.ReadAllBytes(datei)
+        Dim heer As DataRow = main.m_unitDS.Tables("Krieger").Select("nummer = 101")(0)
+        Dim ziel As Object() = {heer("GF_nach"), heer("KF_nach")}
+        Try
+            ' A new file with one more army of Yaromo is imported when the map is loaded, as on
+            ' the first start after it came.
+            IO.File.AppendAllText(datei, "103;Yaromo;Kriegerheer;31;7;" & vbLf)
+            main.ReloadMapToolStripMenuItem.PerformClick()
+            heer("GF_nach") = 31
+            heer("KF_nach") = 7
+            main.ZeigeEreignisseToolStripMenuItem.PerformClick()
+            Dim konflikte As Konflikte = Application.OpenForms.OfType(Of Konflikte)().Single()
+            Dim gegner As List(Of String) = konflikte.m_kol_grid.Rows.Cast(Of DataGridViewRow)().
+                Select(Function(z) $"{z.Cells("KOLGC_idstr").Value} {z.Cells("KOLGC_kol_reich").Value} {z.Cells("KOLGC_gf").Value}/{z.Cells("KOLGC_kf").Value}").ToList()
+            konflikte.Close()
+            Assert.Contains("101/103 Yaromo 31/7", gegner)
+        Finally
+            heer("GF_nach") = ziel(0)
+            heer("KF_nach") = ziel(1)
+            IO.File.WriteAllBytes(datei, inhalt)
+            IO.File.SetLastWriteTime(datei, zeit)
+            main.ReloadMapToolStripMenuItem.PerformClick()
+        End Try
+    End Sub
+End Class
