@@ -51,9 +51,10 @@ Public Class MenuTests
             Assert.Equal(1, gespeichert.Table.Rows(0)("Wegerecht"))
         Finally
             gespeichert.Table.Rows(0)("Wegerecht") = 0
-            gespeichert.Update()
+            Answering(Sub() gespeichert.Update(), DialogResult.OK)
         End Try
     End Sub
+
     <Fact>
     Public Sub FixedArmyTypedIntoTheGridIsStoredOnceWithoutABox()
         Dim main As WELRIVIA_MAIN = World.MainWindow()
@@ -89,6 +90,7 @@ Public Class MenuTests
         Assert.Equal(CStr(main.UnitHelper.UnitDS.AllTables().Sum(Function(t) CInt(t.Compute("Sum(hf_alt)", "")))), hf)
         Assert.Equal(If(alt = neu, Color.LightGreen, Color.LightCoral), farbe)
     End Sub
+
     <Fact>
     Public Sub ConflictsListAnEnemyArmyOnTheTargetAfterANewEnemyFile()
         Dim main As WELRIVIA_MAIN = World.MainWindow()
