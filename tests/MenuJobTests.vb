@@ -152,7 +152,7 @@ Public Class MenuJobTests
         File.Delete("_DATA/Zip/Theostelos_1.zip")
         OrdersOfTheMonth()
         Try
-            Sql(Realm, "UPDATE Krieger SET GF_nach = 28, KF_nach = 7, Befehl_bew = 'O' WHERE nummer = 101")
+            Sql(Realm, "UPDATE Krieger SET GF_nach = 28, KF_nach = 7, Befehl_bew = 'O' WHERE nummer = 101; UPDATE Settings SET Phase = 1")
             Dim schatz As Integer = CInt(Sql(Realm, "SELECT Reichschatz FROM Schatzkammer WHERE monat = 1"))
             main.SLFlag = True
             EndTurn(main)
@@ -182,14 +182,23 @@ Public Class MenuJobTests
     Public Sub TurnOrderShowsTheMonthInTheRealmsColours()
         Dim main As WELRIVIA_MAIN = World.MainWindow()
         Dim rows As New List(Of DataGridViewRow)
-        Dim readOnlyGrid As Boolean
+        Dim readOnlyGrid As New List(Of Boolean)
         LeaveGameMaster(main)
-        World.WhileModal(Of Zugreihenfolge)(Sub() main.ZugreihenfolgeToolStripMenuItem.PerformClick(),
-                                            Sub(dlg)
-                                                rows.AddRange(dlg.m_grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow))
-                                                readOnlyGrid = dlg.m_grid.ReadOnly
-                                            End Sub)
-        Assert.True(readOnlyGrid)
+        Try
+            ' As realm, then editable for the game master.
+            For Each sl As Boolean In {False, True}
+                main.SLFlag = sl
+                rows.Clear()
+                World.WhileModal(Of Zugreihenfolge)(Sub() main.ZugreihenfolgeToolStripMenuItem.PerformClick(),
+                                                    Sub(dlg)
+                                                        rows.AddRange(dlg.m_grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow))
+                                                        readOnlyGrid.Add(dlg.m_grid.ReadOnly)
+                                                    End Sub)
+            Next
+        Finally
+            LeaveGameMaster(main)
+        End Try
+        Assert.Equal({True, False}, readOnlyGrid)
         Assert.Equal({"Theostelos", "Yaromo", "Oernsgard"}, rows.Select(Function(r) CStr(r.Cells("Reich").Value)).ToArray())
         Assert.All(rows, Sub(r) Assert.Equal(System.Drawing.Color.LightGreen, r.DefaultCellStyle.BackColor))
         Assert.Equal({1, 2, 3}.Select(Function(n) ReichHelper.GetReichColor(n)).ToArray(), rows.Select(Function(r) r.Cells(0).Style.BackColor).ToArray())
@@ -251,11 +260,11 @@ Public Class MenuJobTests
         Dim storedPhase As Integer = stored.Phase
         Try
             main.Phase = 0
-            ' Menu answered No: nothing changes. The top bar's button answered Yes.
-            World.Answering(Sub() main.PhaseÜberspringenToolStripMenuItem.PerformClick(), DialogResult.No)
+            ' The top bar's button answered No: nothing changes. The menu answered Yes.
+            World.Answering(Sub() main.btn_phase.PerformClick(), DialogResult.No)
             Assert.Equal(0, main.Phase)
             Assert.Equal(CStr(storedPhase), Sql(Realm, "SELECT Phase FROM Settings"))
-            World.Answering(Sub() main.btn_phase.PerformClick(), DialogResult.Yes)
+            World.Answering(Sub() main.PhaseÜberspringenToolStripMenuItem.PerformClick(), DialogResult.Yes)
             Assert.Equal("1", Sql(Realm, "SELECT Phase FROM Settings"))
             Assert.Equal(1, main.Phase)
             Assert.True(main.Button_panel.Visible)
