@@ -22,6 +22,7 @@ Public Class CombatSheetTests
             main.ms_btn_Exceladdattacker1.PerformClick()
         Finally
             Console.SetOut(konsole)
+            main.SLFlag = False
         End Try
 
         Dim zellen As String = ausgabe.ToString()
