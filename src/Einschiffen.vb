@@ -84,7 +84,7 @@ Public Class Einschiffen
             For Each u In target
                 If (u.nummer >= 300) And (u.nummer <= 399) Then
                     ' One Item per ship. richtung points from the unit's field to the water field.
-                    result.Add(New Item(unit, n.destination, n.richtung, u))
+                    result.Add(New Item(unit, n.destination, n.richtung, WELRIVIA_MAIN.GetInstance.UnitHelper.getSchiffe(u.nummer)))
                 End If
             Next
         Next

@@ -329,7 +329,9 @@ Public Class Databoss
                 Dim builder As New OleDbCommandBuilder(pair.Adapter)
                 builder.QuotePrefix = "["
                 builder.QuoteSuffix = "]"
-                ' Only Tables(0) of each dataset is written back.
+                ' Only Tables(0) of each dataset is written back. Rows a grid still holds in edit
+                ' have their new values only as proposed ones, so their edits are ended first.
+                For Each row As DataRow In pair.Dataset.Tables(0).Rows : row.EndEdit() : Next
                 rowChanges += pair.Adapter.Update(pair.Dataset.Tables(0))
                 builder.Dispose()
             End If
@@ -360,6 +362,7 @@ Public Class Databoss
                 Dim builder As New Global.System.Data.OleDb.OleDbCommandBuilder(pair.Adapter)
                 builder.QuotePrefix = "["
                 builder.QuoteSuffix = "]"
+                For Each row As DataRow In pair.Dataset.Tables(0).Rows : row.EndEdit() : Next
                 pair.Adapter.Update(pair.Dataset.Tables(0))
                 builder.Dispose()
             End If

@@ -312,6 +312,8 @@ Public Class UnitGrid
             End If
 
             u.Fusmit = m_unit.SelectedRows(0).Cells("fusmit").Value.ToString
+            u.Garde = m_unit.SelectedRows(0).Cells("Garde").Value
+            u.chars = m_unit.SelectedRows(0).Cells("chars").Value.ToString
 
             ' The helper is cleared first so that it holds exactly the selected unit.
             WELRIVIA_MAIN.GetInstance().UnitHelper.clearList()

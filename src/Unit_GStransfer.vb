@@ -187,6 +187,16 @@ Public Class Unit_GStransfer
                 End If
 
             ElseIf Auswahl.Text = "GS von RS zur Einheit" Then
+                If CInt(RS.Text) < CInt(Transfersumme.Text) Then
+                    MsgBox("Soviel Gold habt ihr nicht", MsgBoxStyle.OkOnly, "Das Wasser jammert:")
+                    Exit Sub
+                Else
+                    GS.Text = (CInt(GS.Text) + CInt(Transfersumme.Text)).ToString
+                    RS.Text = (CInt(RS.Text) - CInt(Transfersumme.Text)).ToString
+                    b_safe = True
+                End If
+
+            ElseIf Auswahl.Text = "bes. GS von Einheit zu Einheit" Then
                 Dim zieleinheit As New unititem
 
                 ' Single-character entries are rejected, so one-digit unit numbers cannot be
@@ -204,29 +214,18 @@ Public Class Unit_GStransfer
                 ' Linear scan; the first unit with a matching number wins.
                 For Each eintrag As unititem In uh.list
                     If eintrag.nummer = CInt(m_zieleinheit.Text) Then
-                        zieleinheit = eintrag
+                        zieleinheit = uh.getUnit(DBConnection.getTablename(eintrag.nummer), eintrag.nummer)
                         Exit For
                     End If
                 Next
-                If CInt(RS.Text) < CInt(Transfersumme.Text) Then
-                    MsgBox("Soviel Gold habt ihr nicht", MsgBoxStyle.OkOnly, "Das Wasser jammert:")
-                    Exit Sub
-                Else
-                    GS.Text = (CInt(GS.Text) + CInt(Transfersumme.Text)).ToString
-                    RS.Text = (CInt(RS.Text) - CInt(Transfersumme.Text)).ToString
-                    b_safe = True
-                    zieleinheit.Kampfeinnahmen = zieleinheit.Kampfeinnahmen + CInt(Transfersumme.Text)
-                    WELRIVIA_MAIN.GetInstance.UnitHelper.saveToDS(zieleinheit)
-                End If
-
-            ElseIf Auswahl.Text = "bes. GS von Einheit zu Einheit" Then
                 If CInt(Transfersumme.Text) > CInt(Kampfeinnahmen.Text) Then
                     MsgBox("Soviel Kampfeinnahmen hat die Einheit nicht", MsgBoxStyle.OkOnly, "Das Wasser jammert:")
                     Exit Sub
                 Else
                     Kampfeinnahmen.Text = CInt(Kampfeinnahmen.Text) - CInt(Transfersumme.Text)
                     b_safe = True
-
+                    zieleinheit.Kampfeinnahmen = zieleinheit.Kampfeinnahmen + CInt(Transfersumme.Text)
+                    WELRIVIA_MAIN.GetInstance.UnitHelper.saveToDS(zieleinheit)
                 End If
 
             End If

@@ -707,8 +707,15 @@ Partial Public Class WELRIVIA_MAIN
             SelectedGrid.SelectedRows.Item(0).Cells("GF_nach").Value = SelectedGrid.SelectedRows.Item(0).Cells("GF_von").Value
             SelectedGrid.SelectedRows.Item(0).Cells("KF_nach").Value = SelectedGrid.SelectedRows.Item(0).Cells("KF_von").Value
         End If
-        ' The update runs whether or not a row was changed above.
-        m_unitDS.Update(GridModus.ToString)
+        ' The update runs whether or not a row was changed above. Wizards and characters live in
+        ' m_charDS under their own table names.
+        If GridModus = GridModus.Zauberer Then
+            m_charDS.Update("Zauberer")
+        ElseIf GridModus = GridModus.Charaktere Then
+            m_charDS.Update("Chars")
+        Else
+            m_unitDS.Update(GridModus.ToString)
+        End If
     End Sub
 
     Private Sub btn_nextunit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_nextunit.Click

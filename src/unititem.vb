@@ -133,11 +133,7 @@ Public Class unititem
         End Set
     End Property
 
-    ''' <summary>
-    ''' Unlike the fields above, this starts as Nothing, so befehl_bew returns Nothing until it
-    ''' is set.
-    ''' </summary>
-    Private m_Befehl_bew As String
+    Private m_Befehl_bew As String = ""
     Public Property befehl_bew() As String
         Get
             Return m_Befehl_bew
@@ -161,11 +157,7 @@ Public Class unititem
         End Set
     End Property
 
-    ''' <summary>
-    ''' Also starts as Nothing, not "", so callers must allow for Nothing as well as an empty
-    ''' string.
-    ''' </summary>
-    Private m_befehl_ang As String
+    Private m_befehl_ang As String = ""
     Public Property Befehl_ang() As String
         Get
             Return m_befehl_ang
