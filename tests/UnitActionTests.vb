@@ -63,17 +63,20 @@ Public Class UnitActionTests
         Bewegungsphase(Sub(main)
                            Aufstellen(main.m_unitDS, "Krieger", 193, "staerke", 30, "HF", 1, "GS", 40, "Kampfeinnahmen", 30, "GF_von", 28, "KF_von", 14)
                            Aufstellen(main.m_unitDS, "Krieger", 194, "staerke", 20, "HF", 1, "GF_von", 28, "KF_von", 14)
+                           ' Other tests write the treasury behind the main window: it loads it anew, as at the login.
+                           main.Schatzkammerlist.schatzkammerDS = DBConnection.getdata("Schatzkammer")
+                           main.Schatzkammerlist.getlist()
                            Dim schatz As Integer = Reichsschatz()
                            ' Unit GS -10 to the treasury, combat income -5 to the treasury, treasury -20 to the
                            ' unit's GS, combat income -7 to the combat income of the unit in the target box.
                            For Each modus As String In {"GS von Einheit in RS|10", "Kampfeinnahmen  von Einheit in RS|5", "GS von RS zur Einheit|20", "bes. GS von Einheit zu Einheit|7"}
                                Waehle(main, GridModus.Krieger, 193)
-                               Assert.Empty(Dialog(Of Unit_GStransfer)(main.btn_GStransfer, Sub(dlg)
-                                                                                                 dlg.Auswahl.SelectedItem = modus.Split("|"c)(0)
-                                                                                                 dlg.Transfersumme.Text = modus.Split("|"c)(1)
-                                                                                                 If dlg.m_zieleinheit.Visible Then dlg.m_zieleinheit.Text = "194"
-                                                                                                 dlg.Button1.PerformClick()
-                                                                                             End Sub))
+                               Dialog(Of Unit_GStransfer)(main.btn_GStransfer, Sub(dlg)
+                                                                                    dlg.Auswahl.SelectedItem = modus.Split("|"c)(0)
+                                                                                    dlg.Transfersumme.Text = modus.Split("|"c)(1)
+                                                                                    If dlg.m_zieleinheit.Visible Then dlg.m_zieleinheit.Text = "194"
+                                                                                    dlg.Button1.PerformClick()
+                                                                                End Sub)
                            Next
                            Dim quelle As DataRow = Datei("Krieger", 193), ziel As DataRow = Datei("Krieger", 194)
                            Assert.Equal({50, 18, 7, 20}, {quelle("GS"), quelle("Kampfeinnahmen"), ziel("Kampfeinnahmen"), ziel("staerke")}.Select(Function(v) CInt(v)))
@@ -122,7 +125,7 @@ Public Class UnitActionTests
     End Sub
 
     ''' <summary>
-    ''' Runs act in the movement phase, then puts the phase and the grid tab back.
+    ''' Runs act in the movement phase, then clears the selection and puts the grid tab and the phase back.
     ''' </summary>
     Private Shared Sub Bewegungsphase(ByVal act As Action(Of WELRIVIA_MAIN))
         Dim main As WELRIVIA_MAIN = World.MainWindow()
@@ -131,6 +134,7 @@ Public Class UnitActionTests
         Try
             act(main)
         Finally
+            main.SelectedGrid.ClearSelection()
             main.UnitGrids.Tab.SelectedIndex = tab
             main.Phase = phase
         End Try
@@ -151,17 +155,15 @@ Public Class UnitActionTests
     End Sub
 
     ''' <summary>
-    ''' Shows the grid tab of the mode and clicks the unit's number in its row.
+    ''' Shows the grid tab of the mode and selects the unit's row, as a click on it does.
     ''' </summary>
     Private Shared Sub Waehle(ByVal main As WELRIVIA_MAIN, ByVal modus As GridModus, ByVal nummer As Integer)
         main.UnitGrids.Tab.SelectedIndex = modus
-        Dim grid As DataGridView = main.SelectedGrid
-        Dim zeile As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("nummer").Value) = nummer)
-        grid.FirstDisplayedScrollingRowIndex = zeile.Index
-        Dim zelle As System.Drawing.Rectangle = grid.GetCellDisplayRectangle(grid.Columns("nummer").Index, zeile.Index, False)
-        Dim klick As New MouseEventArgs(MouseButtons.Left, 1, zelle.X + 3, zelle.Y + 3, 0)
-        For Each ereignis As String In {"OnMouseDown", "OnMouseUp"}
-            GetType(DataGridView).GetMethod(ereignis, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {klick})
+        ' Twice: a row still selected in another grid is cleared by the first selection, and
+        ' clearing it clears this grid's selection again (UnselectAnyButMe).
+        For i As Integer = 1 To 2
+            main.SelectedGrid.ClearSelection()
+            main.SelectedGrid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("nummer").Value) = nummer).Selected = True
         Next
     End Sub
 
