@@ -31,6 +31,7 @@ Public Class Lehensvergabe
 
     Private Sub btn_action_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_action.Click
         ' Edits reach the database only here; btn_close closes without calling Update.
+        m_databinding.EndEdit()
         m_ds.Update()
         Me.Close()
     End Sub

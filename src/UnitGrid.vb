@@ -219,8 +219,7 @@ Public Class UnitGrid
     End Function
 
     Public Sub RefreshUnitGrid(triggerByGrid As Boolean)
-        ' The menu is rebuilt before the init check, so the forced ShowZombies reset also happens
-        ' during startup.
+        ' The menu is rebuilt before the init check, so it is also built during startup.
         InitGridMenu()
         WELRIVIA_MAIN.GetInstance().UnitGrids.UnselectAnyButMe(m_unit)
         ' Nothing below runs until the main form has finished initialising, including the row
@@ -501,9 +500,8 @@ Public Class UnitGrid
         m_showZombies = New ToolStripMenuItem("Show Zombies")
         m_showZombies.CheckOnClick = True
         ' Because m_showZombies is declared WithEvents, its handler is attached when the item is
-        ' assigned. Setting Checked here raises CheckedChanged and sets ShowZombies to True on
-        ' every rebuild, which means on every selection change.
-        m_showZombies.Checked = True
+        ' assigned. The rebuilt menu shows the current setting, so CheckedChanged leaves it as it is.
+        m_showZombies.Checked = m_showallZombies
         m_gridMenu.Items.Add(m_showZombies)
         ' With no selection, the new menu is not attached, and the grid keeps its previous context
         ' menu.

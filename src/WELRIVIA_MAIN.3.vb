@@ -307,6 +307,8 @@ Partial Public Class WELRIVIA_MAIN
         ' The map dataset has to exist before both drawing objects are built from it. The map is
         ' loaded before units are added to it.
         m_DS_Karte = DBConnection.getdata("Karte")
+        ' maphelper keeps its first instance: a reload builds its fields anew from the data read here.
+        If m_mapHelper IsNot Nothing Then m_mapHelper.m_fields.Clear() : m_mapHelper.Init(m_DS_Karte)
         m_drawingObject = New drawing(m_map, m_DS_Karte, m_dbcon)
         m_drawingField = New drawing(m_map, m_DS_Karte, m_dbcon)
         m_mapHelper = m_drawingObject.mapHelper

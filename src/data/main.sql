@@ -57,6 +57,8 @@ INSERT INTO DBTablesextern (id, tablename, usedbflag) VALUES
 
 INSERT INTO monat (zug) VALUES (1);
 
+INSERT INTO myforms (formname) VALUES ('Main'), ('Heeresblaetter');
+
 -- Three sample realms (numbers and names as in ReichHelper.ReichsNummern). The password is the
 -- placeholder the code holds for database passwords.
 INSERT INTO DBHandle (Nummer, DBName, DBPass, Reich) VALUES
