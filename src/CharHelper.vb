@@ -173,7 +173,7 @@ Public Class CharHelper
                 If kf = CInt(dr.Item("KF_von")) Then
                     nci = New charitem
                     nci.nummer = CInt(dr.Item("nummer"))
-                    nci.gp_akt = CInt(dr.Item("GP_Aktuell"))
+                    nci.gp_akt = CInt(dr.Item("GP_akt"))
                     nci.gp_ges = CInt(dr.Item("gp_ges"))
                     nci.spielername = CStr(dr.Item("charname"))
                     nci.Beschriftung = CStr(dr.Item("Beschriftung"))
@@ -202,7 +202,7 @@ Public Class CharHelper
                 If kf = CInt(dr.Item("KF_von")) Then
                     nci = New charitem
                     nci.nummer = CInt(dr.Item("nummer"))
-                    nci.gp_akt = CInt(dr.Item("GP_Aktuell"))
+                    nci.gp_akt = CInt(dr.Item("GP_akt"))
                     nci.gp_ges = CInt(dr.Item("gp_ges"))
                     nci.spielername = CStr(dr.Item("charname"))
                     nci.Beschriftung = CStr(dr.Item("Beschriftung"))

@@ -251,7 +251,7 @@ Public Class DBConnection
             With charitem
                 .nummer = nummer
                 .charname = row("charname").ToString
-                .gp_akt = row("GP_Aktuell")
+                .gp_akt = row("GP_akt")
                 .gp_ges = row("gp_ges")
                 If row("spielername") Is Nothing Then
                     .spielername = " "

@@ -204,6 +204,7 @@ Partial Class Ruestungsmain
                 ' 4200. If Reichsschatz_alt does not parse, the error is shown, but the stored
                 ' value, Ausgaben and the mirror label are still updated.
                 Reichsschatz_neu.Text = CInt(Reichsschatz_alt.Text) - value + AusgabenBes
+                reichschatzNeu = Reichsschatz_neu.Text
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "GesamteAusgaben", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
@@ -443,6 +444,7 @@ Partial Class Ruestungsmain
             ' RO_Reperatur and RO_Upgrade are filled by the This_ setters in
             ' get_geruestete_ruestorte, which must run first.
             RO_ausgaben.Text = (ausgaben + CInt(RO_Reperatur.Text) + CInt(RO_Upgrade.Text)).ToString
+            Ausgaben_ThisRuestort = RO_ausgaben.Text
         Catch ex As Exception
             MessageBox.Show("Fehler bei der Berechnung der Ausgaben." & vbCrLf & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -526,6 +528,7 @@ Partial Class Ruestungsmain
     ''' row.
     ''' </summary>
     Private Sub m_ruestortgrid_CellContentClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles m_ruestortgrid.SelectionChanged, m_ruestortgrid.CellContentClick
+        If m_ruestortgrid.SelectedRows.Count < 1 Then Exit Sub
         ' Both texts are zeroed before the Collect calls so values from the previous site are not
         ' left showing.
         tb_thisbeseinnahmen_verbraucht.Text = 0
@@ -561,8 +564,8 @@ Partial Class Ruestungsmain
             g.DrawImage(WELRIVIA_MAIN.GetInstance().m_map.Map, CInt(x_pos * factor), CInt(y_pos * factor), CInt(WELRIVIA_MAIN.GetInstance().m_map.Map.Width * factor), CInt(WELRIVIA_MAIN.GetInstance().m_map.Map.Height * factor))
         End Using
         ' The old bitmap is disposed before the new one is assigned, so reselecting does not pile
-        ' up bitmaps. minimap must already hold an image at this point.
-        minimap.Image.Dispose()
+        ' up bitmaps.
+        If minimap.Image IsNot Nothing Then minimap.Image.Dispose()
         minimap.Image = bmp
         minimap.Refresh()
 
@@ -626,6 +629,7 @@ Partial Class Ruestungsmain
         get_geruestete_bauwerke()
         get_geruestete_ruestorte(gf, kf)
         calculate_gesamtsumme()
+        calculate_this_gesamtsumme()
         CollectKampfeinnahmen()
         CollectVerbrauchteKampfeinnahmen()
     End Sub

@@ -481,8 +481,7 @@ Partial Public Class Ruestungsmain
             CInt(m_grid_dmgBW.SelectedRows(0).Cells("GCDBW_BP_akt").Value), _
             CInt(m_grid_dmgBW.SelectedRows(0).Cells("GCDBW_BP_max").Value))
         neu.ShowDialog()
-        ' Only the damaged-building grid is reloaded here, not the whole form through
-        ' refreshvalues.
+        refreshvalues()
         getDMGBW()
     End Sub
 

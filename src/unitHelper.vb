@@ -1225,7 +1225,7 @@ Public Class unitHelper
 
 	''' <summary>
 	''' Uses the same matching as getAllUnitsOfSamePosition, but for an explicit field and without
-	''' leaving any unit out. It fills the same reduced set of fields.
+	''' leaving any unit out. It fills the same reduced set of fields and the two orders.
 	''' </summary>
 	Public Function getAllUnitsONSamePosition(ByVal gf As Integer, ByVal kf As Integer) As List(Of unititem)
 		Dim unlist As New List(Of unititem)
@@ -1275,6 +1275,8 @@ Public Class unitHelper
 						ui.Fusmit = CStr(theRow("fusmit"))
 						ui.Kampfeinnahmen_alt = CInt(theRow("Kampfeinnahmen_alt"))
 						ui.GS_alt = CInt(theRow("GS_alt"))
+						ui.Befehl_ang = If(IsDBNull(theRow("befehl_ang")), "", CStr(theRow("befehl_ang")))
+						ui.befehl_bew = If(IsDBNull(theRow("Befehl_bew")), "", CStr(theRow("Befehl_bew")))
 						unlist.Add(ui)
 					End If
 				End If

@@ -150,7 +150,6 @@ CREATE TABLE Zauberer (
   Einheit          TEXT NOT NULL DEFAULT '',
   GP_ges INT NOT NULL DEFAULT 0, GP_akt INT NOT NULL DEFAULT 0,
   GP_ges_alt INT NOT NULL DEFAULT 0, GP_akt_alt INT NOT NULL DEFAULT 0,
-  GP_Aktuell INT NOT NULL DEFAULT 0,
   gf_von INT NOT NULL DEFAULT 0, kf_von INT NOT NULL DEFAULT 0,
   GF_nach INT NOT NULL DEFAULT 0, kf_nach INT NOT NULL DEFAULT 0,
   rp INT NOT NULL DEFAULT 0, bp INT NOT NULL DEFAULT 0, bp_max INT NOT NULL DEFAULT 0,
@@ -172,7 +171,6 @@ CREATE TABLE Chars (
   Einheit          TEXT NOT NULL DEFAULT '',
   GP_ges INT NOT NULL DEFAULT 0, GP_akt INT NOT NULL DEFAULT 0,
   GP_ges_alt INT NOT NULL DEFAULT 0, GP_akt_alt INT NOT NULL DEFAULT 0,
-  GP_Aktuell INT NOT NULL DEFAULT 0,
   gf_von INT NOT NULL DEFAULT 0, kf_von INT NOT NULL DEFAULT 0,
   GF_nach INT NOT NULL DEFAULT 0, kf_nach INT NOT NULL DEFAULT 0,
   rp INT NOT NULL DEFAULT 0, bp INT NOT NULL DEFAULT 0, bp_max INT NOT NULL DEFAULT 0,
@@ -315,10 +313,10 @@ UPDATE Reiter  SET staerke=100, staerke_alt=100, HF=1, HF_alt=1, GS=50, GS_alt=5
 UPDATE Schiffe SET staerke=5, staerke_alt=5, HF=1, HF_alt=1,
                    GF_von=51, KF_von=5, BP=15, BP_max=15 WHERE nummer=301;
 UPDATE Zauberer SET charname='Magister Alrik', Spielername='Spieler', Beschriftung='Z1',
-                    GP_ges=20, GP_akt=20, GP_ges_alt=20, GP_akt_alt=20, GP_Aktuell=20,
+                    GP_ges=20, GP_akt=20, GP_ges_alt=20, GP_akt_alt=20,
                     gf_von=27, kf_von=10, bp=12, bp_max=12 WHERE nummer=501;
 UPDATE Chars    SET charname='Ritter Kunibert', Spielername='Spieler', Beschriftung='C1',
-                    GP_ges=10, GP_akt=10, GP_ges_alt=10, GP_akt_alt=10, GP_Aktuell=10,
+                    GP_ges=10, GP_akt=10, GP_ges_alt=10, GP_akt_alt=10,
                     gf_von=27, kf_von=8, bp=12, bp_max=12 WHERE nummer=601;
 
 INSERT INTO Schatzkammer (monat, Reichschatz) VALUES (1, 5000);
