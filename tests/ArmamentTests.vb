@@ -64,11 +64,16 @@ Public Class ArmamentTests
     End Sub
 
     <Fact>
-    Public Sub RecruitingStoresTheOrderTheNextDialogShowsItsCostAndDeletingRemovesIt()
+    Public Sub RecruitingStoresTheOrderTheDialogsShowItsCostAndDeletingRemovesIt()
         Dim expected As String = Nothing, shown As String = Nothing, stored As Integer, left As Integer
         InArmament(Sub(w)
+                       Dim dialog As Action = Sub() World.WhileModal(Of Ruestung_Neuruestung_Reiter)(Sub() Press(w.btn_Reiter_Neuruestung),
+                                                                                                   Sub(d) shown &= $" {d.Reichsschatz_neu.Text}/{d.ausgaben_ruestort.Text}")
+                       Choose(w.m_ruestortgrid, "GC_GF", 52)
+                       Dim hafen As String = w.RO_ausgaben.Text
                        Choose(w.m_ruestortgrid, "GC_GF", 27)
-                       expected = $"{CInt(w.Reichsschatz_neu.Text) - 150}/{CInt(w.RO_ausgaben.Text) + 150}"
+                       Dim schatz As Integer = CInt(w.Reichsschatz_neu.Text) - 150
+                       expected = $" {schatz}/{CInt(w.RO_ausgaben.Text) + 150} {schatz}/{hafen}"
                        World.WhileModal(Of Ruestung_Neuruestung_Krieger)(Sub() Press(w.btn_krieger_neuruesten),
                                                                         Sub(d)
                                                                             d.staerke.Text = "100"
@@ -76,8 +81,10 @@ Public Class ArmamentTests
                                                                             d.btn_action.PerformClick()
                                                                         End Sub)
                        stored = Rows("ruestung", "nummer = 199 AND gf = 27 AND kf = 8 AND k = 100 AND hf = 1 AND neuruestung = 1").Length
-                       World.WhileModal(Of Ruestung_Neuruestung_Reiter)(Sub() Press(w.btn_Reiter_Neuruestung),
-                                                                       Sub(d) shown = d.Reichsschatz_neu.Text & "/" & d.ausgaben_ruestort.Text)
+                       dialog()
+                       Choose(w.m_ruestortgrid, "GC_GF", 52)
+                       dialog()
+                       Choose(w.m_ruestortgrid, "GC_GF", 27)
                        World.Answering(Sub() Press(w.btn_krieger_ruestungloeschen), DialogResult.Yes)
                        left = Rows("ruestung", "gf = 27 AND kf = 8 AND nummer > 100 AND nummer < 200").Length
                    End Sub)
