@@ -249,11 +249,11 @@ Partial Public Class WELRIVIA_MAIN
                                 Row("bp") = Row("bp_max")
                                 Row("hoehenstufen") = 0
                                 Row("schritt") = 0
-                                ' X1 to X9 are cleared for every unit. X10 to X19 are cleared only
-                                ' for numbers below 500.
+                                ' X1 to X9 and Y1 to Y9 are cleared for every unit. X10 to X19 and Y10
+                                ' to Y19 are cleared only for numbers below 500.
                                 For i = 1 To 9
                                     Row(String.Format("X{0}", i)) = 0
-                                    Row(String.Format("X{0}", i)) = 0
+                                    Row(String.Format("Y{0}", i)) = 0
                                 Next
                                 If undoItem.Nummer < 500 Then
                                     Row("hf") = undoItem.Heerfuehrer_nach_Undo
@@ -263,7 +263,7 @@ Partial Public Class WELRIVIA_MAIN
                                     Row("SKP") = Row("SKP_alt")
                                     For i = 10 To 19
                                         Row(String.Format("X{0}", i)) = 0
-                                        Row(String.Format("X{0}", i)) = 0
+                                        Row(String.Format("Y{0}", i)) = 0
                                     Next
                                     ' A unit left with no strength also loses its origin field.
                                     If undoItem.Staerke_nach_Undo = 0 Then

@@ -324,11 +324,10 @@ Partial Public Class WELRIVIA_MAIN
 
     Private Sub KICBO_gelaendetyp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KICBO_gelaendetyp.SelectedIndexChanged
         Try
-            ' Entries are expected as "x#y", and the second segment is copied. Further segments
-            ' are dropped. An entry without '#' splits into one element, so index 1 throws and the
-            ' catch shows the message in a box.
+            ' Entries are expected as "x#y", and the first segment, the number, is copied.
+            ' Further segments are dropped.
             Dim irgendwas() As String = Me.KICBO_gelaendetyp.Text.Split("#"c)
-            Me.KI_gelaendetyp.Text = irgendwas(1)
+            Me.KI_gelaendetyp.Text = irgendwas(0)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "KICBO_gelaendetyp_SelectedIndexChanged", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -338,7 +337,7 @@ Partial Public Class WELRIVIA_MAIN
         Try
             ' Same "x#y" format as the terrain combo.
             Dim irgendwas() As String = Me.KICBO_Reich.Text.Split("#"c)
-            Me.KI_Reich.Text = irgendwas(1)
+            Me.KI_Reich.Text = irgendwas(0)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "KICBO_Reich_SelectedIndexChanged", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -348,7 +347,7 @@ Partial Public Class WELRIVIA_MAIN
         Try
             ' Same "x#y" format as the terrain combo.
             Dim irgendwas() As String = Me.KICBO_Ruestort.Text.Split("#"c)
-            Me.KI_Ruestort.Text = irgendwas(1)
+            Me.KI_Ruestort.Text = irgendwas(0)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "KICBO_Ruestort_SelectedIndexChanged", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -119,17 +119,17 @@ Public Class Zauber_Wandeinreissen
             ' The cases must match the Richtung items exactly. Any other text changes no wall.
             Select Case m_ziel_richtung1
                 Case "NO"
-                    feld_ziel.MagWand_NO = 1
+                    feld_ziel.zMagWand_NO = 1
                 Case "NW"
-                    feld_ziel.MagWand_NW = 1
+                    feld_ziel.zMagWand_NW = 1
                 Case "W"
-                    feld_ziel.MagWand_W = 1
+                    feld_ziel.zMagWand_W = 1
                 Case "SW"
-                    feld_ziel.MagWand_SW = 1
+                    feld_ziel.zMagWand_SW = 1
                 Case "SO"
-                    feld_ziel.MagWand_SO = 1
+                    feld_ziel.zMagWand_SO = 1
                 Case "O"
-                    feld_ziel.MagWand_O = 1
+                    feld_ziel.zMagWand_O = 1
             End Select
             WELRIVIA_MAIN.GetInstance().m_drawingObject.UpdateMapItem(feld_ziel)
             WELRIVIA_MAIN.GetInstance().m_map.Refresh()
