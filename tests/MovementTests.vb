@@ -20,10 +20,12 @@ Friend Module Moves
         Finally
             For i As Integer = 0 To tables.Length - 1
                 Dim rows As DataRowCollection = Data(main, tables(i)).Tables(tables(i)).Rows
+                Dim changed As Boolean = False
                 For r As Integer = 0 To saved(i).Count - 1
-                    If Not rows(r).ItemArray.SequenceEqual(saved(i)(r)) Then rows(r).ItemArray = saved(i)(r)
+                    If Not rows(r).ItemArray.SequenceEqual(saved(i)(r)) Then rows(r).ItemArray = saved(i)(r) : changed = True
                 Next
-                Data(main, tables(i)).Update()
+                ' Update shows a message box when there is nothing to write.
+                If changed Then Data(main, tables(i)).Update()
                 Rebind(main.UnitGrids.GetGridByTableName(tables(i)))
             Next
             main.Phase = phase
