@@ -386,7 +386,7 @@ Partial Public Class WELRIVIA_MAIN
                     Me.m_map.Refresh()
                     ' The first listed unit is replaced by a copy fetched again by table name and
                     ' number, so it shows the reset values.
-                    Dim unititem1 As unititem = getInstance.UnitHelper.getitem(0)
+                    Dim unititem1 As unititem = getInstance.UnitHelper.list.FirstOrDefault()
                     If unititem1 IsNot Nothing Then
                         getInstance.UnitHelper.clearList()
                         Dim tn As String = DBConnection.getTablename(unititem1.nummer)

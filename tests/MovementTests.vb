@@ -49,12 +49,11 @@ Friend Module Moves
     End Sub
 
     ''' <summary>
-    ''' Undo of the selected unit, confirmed. Afterwards the program asks to select a unit when none
-    ''' was selected in this session (unitHelper.getitem); that box is answered too.
+    ''' Undo of the selected unit, confirmed. Gives the texts of the message boxes it showed.
     ''' </summary>
-    Public Sub PressUndo(ByVal main As WELRIVIA_MAIN)
-        World.Answering(Sub() World.WhileModal(Of Undo)(Sub() main.m_btn_singleundo.PerformClick(), Sub(dlg) dlg.btn_ok.PerformClick()), DialogResult.OK)
-    End Sub
+    Public Function PressUndo(ByVal main As WELRIVIA_MAIN) As List(Of String)
+        Return World.Answering(Sub() World.WhileModal(Of Undo)(Sub() main.m_btn_singleundo.PerformClick(), Sub(dlg) dlg.btn_ok.PerformClick()), DialogResult.OK)
+    End Function
 
     ''' <summary>Selects the unit's row in its tab (101-199 Krieger, ..., 601-699 Chars).</summary>
     Public Sub Pick(ByVal main As WELRIVIA_MAIN, ByVal nummer As Integer)

@@ -39,7 +39,9 @@ Public Class SpellUndoEditorTests
                         main.btn_BEW_Char_O.PerformClick()
                         Dim wizard As DataRow = Stored("Zauberer", 501)
                         Assert.Equal({27, 7, 27, 8}, {wizard("x1"), wizard("y1"), wizard("x2"), wizard("y2")}.Select(Function(v) CInt(v)))
-                        PressUndo(main)
+                        ' No army selected in this session yet, as right after the login: Undo asks for none.
+                        main.UnitHelper.clearList()
+                        Assert.Empty(PressUndo(main))
                         wizard = Stored("Zauberer", 501)
                         Assert.Equal({0, 0, 0, 0, 0, 12}, {wizard("x1"), wizard("y1"), wizard("x2"), wizard("y2"), wizard("GF_nach"), wizard("bp")}.Select(Function(v) CInt(v)))
                     End Sub, "Zauberer")
