@@ -29,11 +29,11 @@ Public Class SL_Main
         mRes = MsgBox("Feindaufklaerunge auf den Server laden ?", vbYesNo, "Hinweis")
         Try
             If mRes = vbYes Then
-                File.Copy("C:\WELRIVIA.NET\_DATA\Kartendaten\Erkenfarakarte.mdb", "\\" & myConstants.Instance.ServerIP & "\" & "WELRIVIAData\Kartendaten\Erkenfarakarte.mdb", True)
+                File.Copy(myConstants.Instance.Kartenpath, "\\" & myConstants.Instance.ServerIP & "\" & "WELRIVIAData\Kartendaten\Erkenfarakarte.mdb", True)
                 ' There is a one-second pause between the two copies. If the first copy fails, the
                 ' second is skipped and a single error message is shown.
                 Threading.Thread.Sleep(1000)
-                File.Copy("C:\WELRIVIA.NET\_DATA\Feindaufklaerung\Feindaufklaerung.dat", "\\" & myConstants.Instance.ServerIP & "\" & "WELRIVIAData\Feindaufklaerung\Feindaufklaerung.dat", True)
+                File.Copy(myConstants.Instance.Feindaufklaerungspath, "\\" & myConstants.Instance.ServerIP & "\" & "WELRIVIAData\Feindaufklaerung\Feindaufklaerung.dat", True)
             End If
         Catch ex As Exception
             MsgBox("Fehler beim Kopieren der Dateien: " & ex.Message, vbCritical, "Fehler")
@@ -270,7 +270,7 @@ Public Class SL_Main
         Dim Y As Integer
         For Each rbi In s_rbh.list
             Dim itm As Mapitem = New Mapitem
-            Dim itm2 As Mapitem = New Mapitem
+            Dim itm2 As Mapitem = Nothing
 
             GFKFHelper.GetXY(rbi.gf, rbi.kf, X, Y)
             Dim nx As Integer = X
@@ -293,74 +293,74 @@ Public Class SL_Main
                         ' gets the opposite side: NO↔SW, NW↔SO, W↔O.
                         itm.Bruecke("NO") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("SW") = 60
                     Case "Bruecke_NW"
                         itm.Bruecke("NW") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("SO") = 60
                     Case "Bruecke_W"
                         itm.Bruecke("W") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("O") = 60
                     Case "Bruecke_SW"
                         itm.Bruecke("SW") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("NO") = 60
                     Case "Bruecke_SO"
                         itm.Bruecke("SO") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("NW") = 60
                     Case "Bruecke_O"
                         itm.Bruecke("O") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("W") = 60
                     Case "Strasse_NO"
                         itm("NO") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("SW") = 60
                     Case "Strasse_NW"
                         itm("NW") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("SO") = 60
                     Case "Strasse_W"
                         itm("W") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("O") = 60
                     Case "Strasse_SW"
                         itm("SW") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("NO") = 60
                     Case "Strasse_SO"
                         itm("SO") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("NW") = 60
                     Case "Strasse_O"
                         itm("O") = 60
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("W") = 60
                     ' For a new build, quays and walls are set on this field only. Repairs below
                     ' also add the points to the opposite side of the neighbour.
@@ -400,74 +400,74 @@ Public Class SL_Main
                     Case "Bruecke_NO"
                         itm.Bruecke("NO") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("SW") += rbi.BP_rep
                     Case "Bruecke_NW"
                         itm.Bruecke("NW") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("SO") += rbi.BP_rep
                     Case "Bruecke_W"
                         itm.Bruecke("W") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("O") += rbi.BP_rep
                     Case "Bruecke_SW"
                         itm.Bruecke("SW") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("NO") += rbi.BP_rep
                     Case "Bruecke_SO"
                         itm.Bruecke("SO") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("NW") += rbi.BP_rep
                     Case "Bruecke_O"
                         itm.Bruecke("O") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Bruecke("W") += rbi.BP_rep
                     Case "Strasse_NO"
                         itm("NO") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("SW") += rbi.BP_rep
                     Case "Strasse_NW"
                         itm("NW") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("SO") += rbi.BP_rep
                     Case "Strasse_W"
                         itm("W") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("O") += rbi.BP_rep
                     Case "Strasse_SW"
                         itm("SW") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("NO") += rbi.BP_rep
                     Case "Strasse_SO"
                         itm("SO") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("NW") += rbi.BP_rep
                     Case "Strasse_O"
                         itm("O") += rbi.BP_rep
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2("W") += rbi.BP_rep
                     Case "Kai_NO"
                         ' Repairs are applied to both sides, using the same opposite-direction
@@ -475,91 +475,90 @@ Public Class SL_Main
                         itm.Kai("NO") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Kai("SW") += rbi.BP_rep
                     Case "Kai_NW"
                         itm.Kai("NW") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Kai("SO") += rbi.BP_rep
                     Case "Kai_W"
                         itm.Kai("W") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Kai("O") += rbi.BP_rep
                     Case "Kai_SW"
                         itm.Kai("SW") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Kai("NO") += rbi.BP_rep
                     Case "Kai_SO"
                         itm.Kai("SO") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Kai("NW") += rbi.BP_rep
                     Case "Kai_O"
                         itm.Kai("O") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Kai("W") += rbi.BP_rep
                     Case "Wall_NO"
                         itm.Wall("NO") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Wall("SW") += rbi.BP_rep
                     Case "Wall_NW"
                         itm.Wall("NW") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Wall("SO") += rbi.BP_rep
                     Case "Wall_W"
                         itm.Wall("W") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Wall("O") += rbi.BP_rep
                     Case "Wall_SW"
                         itm.Wall("SW") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NO", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SW", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Wall("NO") += rbi.BP_rep
                     Case "Wall_SO"
                         itm.Wall("SO") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("NW", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("SO", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Wall("NW") += rbi.BP_rep
                     Case "Wall_O"
                         itm.Wall("O") += rbi.BP_rep
 
                         '2. Brücke hinsetzen
-                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("W", nx, ny)
-                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
+                        WELRIVIA_MAIN.GetInstance.Bewegung.GetField("O", nx, ny)
+                        itm2 = WELRIVIA_MAIN.GetInstance.m_mapHelper(nx, ny)
                         itm2.Wall("W") += rbi.BP_rep
 
                 End Select
             End If
-            ' itm2 is saved as well as itm. For kinds without a neighbour, itm2 is still the blank
-            ' item created at the top of the loop.
+            ' itm2 (the neighbour) is saved as well as itm. For kinds without a neighbour it stays Nothing.
             If itm2 IsNot Nothing Then
                 WELRIVIA_MAIN.GetInstance.m_mapHelper.saveIteminDS(itm2, WELRIVIA_MAIN.GetInstance.m_DS_Karte)
             End If
@@ -575,7 +574,7 @@ Public Class SL_Main
         r_ruestortH.getlist()
         For Each r_ruestort In r_ruestortH.list
             Dim itm As Mapitem = New Mapitem
-            GFKFHelper.GetXY(rbi.gf, rbi.kf, X, Y)
+            GFKFHelper.GetXY(r_ruestort.gf, r_ruestort.kf, X, Y)
             itm = WELRIVIA_MAIN.GetInstance.m_mapHelper(X, Y)
             ' A positive bp_rep is treated as a repair and only adds points. Otherwise the place
             ' moves one step along the upgrade chain.
@@ -990,6 +989,6 @@ Public Class SL_Main
     End Sub
 
     Private Sub btnWriteMonatsInfoWithStartTime_Click(sender As Object, e As EventArgs) Handles btnWriteMonatsInfoWithStartTime.Click
-        write_MontasInfo(False)
+        write_MontasInfo(True)
     End Sub
 End Class

@@ -53,6 +53,8 @@ fa=$(cfg Feindaufklaerungspath)
 mkdir -p "$(dirname "$fa")"
 cp "$here/Feindaufklaerung.dat" "$fa"
 for d in "$(cfg Zippath)" "$(cfg Documentpath)"; do [ -n "$d" ] && mkdir -p "$d"; done
+# stand-in for the server's share \\<ServerIP>\WELRIVIAData, which Mono (MONO_IOMAP=all) puts at /<ServerIP>/WELRIVIAData
+mkdir -p "/$(cfg ServerIP)/WELRIVIAData/Kartendaten" "/$(cfg ServerIP)/WELRIVIAData/Feindaufklaerung"
 
 mv "$main.tmp" "$main"
 echo "makeworld: sample world created in $(pwd)"
