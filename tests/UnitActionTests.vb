@@ -23,7 +23,7 @@ Public Class UnitActionTests
                                                                                        dlg.ziel_gs.Text = "10"
                                                                                        dlg.btn_action.PerformClick()
                                                                                    End Sub))
-                           Dim alt As DataRow = Datei("Krieger", 190), abgespalten As DataRow = Datei("Krieger", neu)
+                           Dim alt As DataRow = Moves.Stored("Krieger", 190), abgespalten As DataRow = Moves.Stored("Krieger", neu)
                            Assert.Equal({60, 1, 20, 40, 1, 10}, {alt("staerke"), alt("HF"), alt("GS"), abgespalten("staerke"), abgespalten("HF"), abgespalten("GS")}.Select(Function(v) CInt(v)))
                            Assert.Equal({"#SA:" & neu, "#ASV:190", "28/12"}, {alt("spaltetab"), abgespalten("spaltetab"), abgespalten("GF_von") & "/" & abgespalten("KF_von")})
                        End Sub)
@@ -54,7 +54,7 @@ Public Class UnitActionTests
                                                                                               dlg.HF_count.Text = "1"
                                                                                               dlg.btn_action.PerformClick()
                                                                                           End Sub))
-                           Assert.Equal({1, 2}, {Datei("Krieger", 191)("HF"), Datei("Krieger", 192)("HF")}.Select(Function(v) CInt(v)))
+                           Assert.Equal({1, 2}, {Moves.Stored("Krieger", 191)("HF"), Moves.Stored("Krieger", 192)("HF")}.Select(Function(v) CInt(v)))
                        End Sub)
     End Sub
 
@@ -78,7 +78,7 @@ Public Class UnitActionTests
                                                                                     dlg.Button1.PerformClick()
                                                                                 End Sub)
                            Next
-                           Dim quelle As DataRow = Datei("Krieger", 193), ziel As DataRow = Datei("Krieger", 194)
+                           Dim quelle As DataRow = Moves.Stored("Krieger", 193), ziel As DataRow = Moves.Stored("Krieger", 194)
                            Assert.Equal({50, 18, 7, 20}, {quelle("GS"), quelle("Kampfeinnahmen"), ziel("Kampfeinnahmen"), ziel("staerke")}.Select(Function(v) CInt(v)))
                            Assert.Equal(schatz + 10 + 5 - 20, Reichsschatz())
                        End Sub)
@@ -95,7 +95,7 @@ Public Class UnitActionTests
                                                                                                dlg.cboFlotten.SelectedItem = dlg.cboFlotten.Items.Cast(Of Einschiffen.Item)().Single(Function(i) i.schiff.nummer = 390)
                                                                                                dlg.btn_action.PerformClick()
                                                                                            End Sub))
-                           Dim schiff As DataRow = Datei("Schiffe", 390), armee As DataRow = Datei("Krieger", 195)
+                           Dim schiff As DataRow = Moves.Stored("Schiffe", 390), armee As DataRow = Moves.Stored("Krieger", 195)
                            Assert.Equal({"#195", "#SCE:195", "#1SK#51/4#1", "Kaperfahrt", "390", "#SCEA:390"}, {schiff("auf_Flotte"), schiff("Befehl_bew"), schiff("Befehl_ang"), schiff("Sonstiges"), armee("auf_Flotte"), armee("Befehl_bew")})
 
                            Waehle(main, GridModus.Krieger, 195)
@@ -103,8 +103,8 @@ Public Class UnitActionTests
                                                                                               dlg.cboFelder.SelectedItem = "52/2"
                                                                                               dlg.btn_action.PerformClick()
                                                                                           End Sub))
-                           schiff = Datei("Schiffe", 390)
-                           armee = Datei("Krieger", 195)
+                           schiff = Moves.Stored("Schiffe", 390)
+                           armee = Moves.Stored("Krieger", 195)
                            Assert.Equal({"", "#SCE:195#SCA:195", "#1SK#51/4#1", "", "#SCEA:390#SCAV:390", "52/2"}, {schiff("auf_Flotte"), schiff("Befehl_bew"), schiff("Befehl_ang"), armee("auf_Flotte"), armee("Befehl_bew"), armee("GF_nach") & "/" & armee("KF_nach")})
                        End Sub)
     End Sub
@@ -118,7 +118,7 @@ Public Class UnitActionTests
                            For Each einheit In {(GridModus.Krieger, "Krieger", 196, 15), (GridModus.Zauberer, "Zauberer", 598, 16), (GridModus.Charaktere, "Chars", 698, 17)}
                                Waehle(main, einheit.Item1, einheit.Item3)
                                Assert.Empty(World.Answering(Sub() main.btn_bleibtstehen.PerformClick(), DialogResult.OK))
-                               Dim zeile As DataRow = Datei(einheit.Item2, einheit.Item3)
+                               Dim zeile As DataRow = Moves.Stored(einheit.Item2, einheit.Item3)
                                Assert.Equal("28/" & einheit.Item4, zeile("GF_nach") & "/" & zeile("KF_nach"))
                            Next
                        End Sub)
@@ -173,15 +173,6 @@ Public Class UnitActionTests
     ''' </summary>
     Private Shared Function Dialog(Of T As Form)(ByVal button As Button, ByVal fill As Action(Of T)) As List(Of String)
         Return World.Answering(Sub() World.WhileModal(Of T)(Sub() button.PerformClick(), fill), DialogResult.OK)
-    End Function
-
-    ''' <summary>
-    ''' The unit's row as the realm file holds it.
-    ''' </summary>
-    Private Shared Function Datei(ByVal tabelle As String, ByVal nummer As Integer) As DataRow
-        Using boss As Databoss = DBConnection.getdataWithFilter(tabelle, "WHERE nummer = " & nummer)
-            Return boss.Table.Rows(0)
-        End Using
     End Function
 
     Private Shared Function Reichsschatz() As Integer
