@@ -48,7 +48,10 @@ Public Class AI_BS
         m_grid.EndEdit()
         Dim bindingsource As BindingSource = TryCast(m_grid.DataSource, BindingSource)
         If bindingsource IsNot Nothing Then
+            ' Under Mono the list would report the added row once more, and the grid would show it twice.
+            bindingsource.RaiseListChangedEvents = False
             bindingsource.EndEdit()
+            bindingsource.RaiseListChangedEvents = True
         End If
         ' notify current row in datagridview about latest changes
         If m_grid.CurrentRow IsNot Nothing AndAlso m_grid.CurrentRow.DataBoundItem IsNot Nothing Then
@@ -60,6 +63,16 @@ Public Class AI_BS
 
         m_ds.Update()
 
+    End Sub
+
+    ''' <summary>
+    ''' Entering the new row: Mono adds the list's new row here, and again when the current cell leaves the
+    ''' grid's placeholder row, which stores a blank row; clearing the current cell leaves one new row.
+    ''' </summary>
+    Private Sub m_grid_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles m_grid.RowEnter
+        If m_grid.DataSource IsNot Nothing AndAlso e.RowIndex >= m_databinding.Count Then
+            m_grid.CurrentCell = Nothing
+        End If
     End Sub
 
     Private Sub btn_action_Click(sender As Object, e As EventArgs) Handles btn_action.Click

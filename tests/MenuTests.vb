@@ -56,21 +56,36 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub FixedArmyTypedIntoTheGridIsStoredOnceWithoutABox()
+    Public Sub FixedArmiesTypedWithEnterAreEachStoredOnceAndKeptWithoutABox()
         Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Dim enter As Reflection.MethodInfo = GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim gezeigt As New List(Of String)
         Dim boxes As List(Of String) = Answering(
             Sub() WhileModal(Of AI_BS)(Sub() main.FestStationierteHeereToolStripMenuItem.PerformClick(),
                                        Sub(dlg)
                                            dlg.m_grid.CurrentCell = dlg.m_grid.Rows(dlg.m_grid.NewRowIndex).Cells(0)
-                                           dlg.m_grid.BeginEdit(True)
-                                           dlg.m_grid.EditingControl.Text = "102"
-                                           dlg.m_grid.EndEdit()
+                                           For Each nummer As String In {"101", "102", "501"}
+                                               dlg.m_grid.BeginEdit(True)
+                                               dlg.m_grid.EditingControl.Text = nummer
+                                               enter.Invoke(dlg.m_grid.EditingControl, {Keys.Enter})
+                                               Application.DoEvents()
+                                           Next
+                                       End Sub), DialogResult.OK)
+        Dim gesetzt As List(Of String) = Answering(
+            Sub() WhileModal(Of AI_BS)(Sub() main.FestStationierteHeereToolStripMenuItem.PerformClick(),
+                                       Sub(dlg)
+                                           gezeigt.AddRange(From r As DataGridViewRow In dlg.m_grid.Rows Where Not r.IsNewRow Select CStr(r.Cells(0).FormattedValue))
+                                           dlg.btn_action.PerformClick()
                                        End Sub), DialogResult.OK)
         Try
             Assert.Empty(boxes)
-            Assert.Equal(1, DBConnection.getdataWithFilter("AI_BS", "WHERE nummer = 102").Table.Rows.Count)
+            Assert.Equal({"101", "102", "501"}, From r As DataRow In DBConnection.getdata("AI_BS").Table.Rows Select CStr(r("nummer")))
+            Assert.Equal({"101", "102", "501"}, gezeigt)
+            Assert.Equal({"Das Feuer schreit !: Einheiten wurden gesetzt"}, gesetzt)
+            Assert.Equal({"27/7", "27/8", "27/10"}, From r As DataRow In {main.m_unitDS.Tables("Krieger").Select("nummer = 101")(0), main.m_unitDS.Tables("Krieger").Select("nummer = 102")(0), main.m_charDS.Tables("Zauberer").Select("nummer = 501")(0)}
+                                                    Select $"{r("GF_nach")}/{r("KF_nach")}")
         Finally
-            main.m_dbcon.deleteTableinDB("AI_BS", "WHERE nummer = 102")
+            main.m_dbcon.deleteTableinDB("AI_BS", "")
         End Try
     End Sub
 
