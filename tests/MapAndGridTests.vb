@@ -9,8 +9,6 @@ Imports WELRIVIA.NET
 ''' of a selected unit (33), each from the main window after the login.
 ''' </summary>
 Public Class MapAndGridTests
-    Private Const Geschuetzt As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
-
     Public Sub New()
         World.Build()
     End Sub

@@ -58,7 +58,7 @@ Public Class MenuTests
     <Fact>
     Public Sub FixedArmiesTypedWithEnterAreEachStoredOnceAndKeptWithoutABox()
         Dim main As WELRIVIA_MAIN = World.MainWindow()
-        Dim enter As Reflection.MethodInfo = GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim enter As Reflection.MethodInfo = GetType(Control).GetMethod("ProcessDialogKey", Geschuetzt)
         Dim gezeigt As New List(Of String)
         Dim boxes As List(Of String) = Answering(
             Sub() WhileModal(Of AI_BS)(Sub() main.FestStationierteHeereToolStripMenuItem.PerformClick(),

@@ -44,7 +44,7 @@ Public Class WindowsTests
 
             ' A click on that field selects it in the list again.
             list.SelectedIndex = If(target = 0, 1, 0)
-            GetType(Feldauswahl).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            GetType(Feldauswahl).GetMethod("OnMouseClick", Geschuetzt).
                 Invoke(form.feldWahl, {New MouseEventArgs(MouseButtons.Left, 1, feld.X, feld.Y, 0)})
             Assert.Equal(target, list.SelectedIndex)
             Assert.True(form.feldWahl.Right <= list.Left, "the field control covers the list")

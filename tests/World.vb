@@ -10,6 +10,11 @@ Imports WELRIVIA.NET
 Friend Module World
     Private m_folder As String
 
+    ''' <summary>
+    ''' Finds the protected and private instance members that the tests call or read.
+    ''' </summary>
+    Public Const Geschuetzt As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+
     Public Function Build() As String
         If m_folder Is Nothing Then
             m_folder = Path.Combine(Path.GetTempPath(), "welrivia-" & Guid.NewGuid().ToString("N"))
@@ -76,7 +81,7 @@ Friend Module World
         Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
-                                           Dim message As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                                           Dim message As Reflection.FieldInfo = box.GetType().GetField("msgbox_text", Geschuetzt)
                                            texts.Add(box.Text & ": " & CStr(message.GetValue(box)))
                                            box.DialogResult = answers(Math.Min(texts.Count, answers.Length) - 1)
                                        Next
