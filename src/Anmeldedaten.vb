@@ -28,9 +28,9 @@ Public Class AnmeldedatenSpeicher
         Dim klar As Byte() = Serialisiere(daten)
         ' Zusätzliche Entropie, um die Verschlüsselung an die Anwendung zu binden
         Dim entropy As Byte() = System.Text.Encoding.UTF8.GetBytes("Strategiespiel-Anmeldedaten")
-        ' LocalMachine scope ties the file to this computer rather than to the Windows user. The
+        ' CurrentUser scope ties the file to the Windows user on this computer. The
         ' entropy bytes must match those in Laden exactly, or decryption fails.
-        Dim verschluesselt As Byte() = System.Security.Cryptography.ProtectedData.Protect(klar, entropy, System.Security.Cryptography.DataProtectionScope.LocalMachine)
+        Dim verschluesselt As Byte() = System.Security.Cryptography.ProtectedData.Protect(klar, entropy, System.Security.Cryptography.DataProtectionScope.CurrentUser)
         ' In Datei schreiben
         IO.File.WriteAllBytes(DateiName, verschluesselt)
     End Sub
@@ -45,9 +45,20 @@ Public Class AnmeldedatenSpeicher
         End If
         Dim verschluesselt As Byte() = IO.File.ReadAllBytes(DateiName)
         Dim entropy As Byte() = System.Text.Encoding.UTF8.GetBytes("Strategiespiel-Anmeldedaten")
-        ' Throws if the file comes from another computer, is damaged, or was written with other
-        ' entropy. Nothing here catches it.
-        Dim klar As Byte() = System.Security.Cryptography.ProtectedData.Unprotect(verschluesselt, entropy, System.Security.Cryptography.DataProtectionScope.LocalMachine)
+        ' Files from older versions were written with LocalMachine scope and are read that way
+        ' when the user scope fails; the next Speichern rewrites them. A file from another
+        ' computer or user, a damaged one, or one written with other entropy gives the empty
+        ' object, as with no file.
+        Dim klar As Byte()
+        Try
+            klar = System.Security.Cryptography.ProtectedData.Unprotect(verschluesselt, entropy, System.Security.Cryptography.DataProtectionScope.CurrentUser)
+        Catch ex As System.Security.Cryptography.CryptographicException
+            Try
+                klar = System.Security.Cryptography.ProtectedData.Unprotect(verschluesselt, entropy, System.Security.Cryptography.DataProtectionScope.LocalMachine)
+            Catch
+                Return New Anmeldedaten()
+            End Try
+        End Try
         Return Deserialisiere(klar)
     End Function
     ''' <summary>
