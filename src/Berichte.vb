@@ -6,7 +6,7 @@ Public Class Berichte
     End Sub
     Public Sub generate_KRSK_HS(ByVal unitds As Databoss)
         Dim fs As New FileStream(m_constants.Documentpath & "HS_KRSK_" & Start.Monat & ".txt", FileMode.Create)
-        Dim sw As New StreamWriter(fs)
+        Using sw As New StreamWriter(fs)
         For Each imytable As DataTable In unitds.AllTables
 
             For Each myunititem As DataRow In imytable.Rows
@@ -28,11 +28,12 @@ Public Class Berichte
 
         Next imytable
         sw.Close()
+        End Using
         MsgBox("Die Daten liegen nun unter:" & m_constants.Documentpath & "HS_KRSK_" & Start.Monat & ".txt", , "Das Bürokratieelementar ist erfreut:")
     End Sub
     Public Sub generate_CZ_HS(ByVal charDS As Databoss)
         Dim fs As New FileStream(m_constants.Documentpath & "HS_CZ_" & Start.Monat & ".txt", FileMode.Create)
-        Dim sw As New StreamWriter(fs)
+        Using sw As New StreamWriter(fs)
         For Each imytable As DataTable In charDS.AllTables
 
             For Each mycharitem As DataRow In imytable.Rows
@@ -50,13 +51,14 @@ Public Class Berichte
 
         Next imytable
         sw.Close()
+        End Using
         MsgBox("Die Daten liegen nun unter:" & m_constants.Documentpath & "HS_CZ_" & Start.Monat & ".txt", , "Das Bürokratieelementar wirkt beglückt:")
     End Sub
 
     Public Sub generate_Kartenhandout(ByVal unitDS As Databoss, ByVal charDS As Databoss)
 
         Dim fs As New FileStream(m_constants.Documentpath & "Handout_" & Start.Monat & ".txt", FileMode.Create)
-        Dim sw As New StreamWriter(fs)
+        Using sw As New StreamWriter(fs)
         For Each imytable As DataTable In unitDS.AllTables
 
             For Each myunititem As DataRow In imytable.Rows
@@ -82,6 +84,7 @@ Public Class Berichte
 
         Next imytable
         sw.Close()
+        End Using
         MsgBox("Die Daten liegen nun unter:" & m_constants.Documentpath & "Handout_" & Start.Monat & ".txt", , "Das Bürokratieelementar ist erfreut:")
     End Sub
 End Class
