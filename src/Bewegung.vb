@@ -195,7 +195,7 @@ Public Class Bewegung
         tempy = y
         tempItem = New Mapitem
         tempItem = WELRIVIA_MAIN.GetInstance.m_mapHelper(tempx, tempy)
-        tempItem.Himmelsrichtung = Direction.NW
+        tempItem.Himmelsrichtung = Direction.O
         tempItem.HimmelsrichtungRev = Direction.W
         If tempItem.GelaendeTyp <> 0 And tempItem.GelaendeTyp <> 1 And tempItem.GelaendeTyp <> 2 And tempItem.GelaendeTyp <> 6 And tempItem.GelaendeTyp <> 7 Then
             tempList.Add(tempItem)
