@@ -26,11 +26,14 @@ Public Class BitteWarten
     End Function
 
     Function GetBiosDate() As Date
-        Dim s As New Management.ManagementObjectSearcher("SELECT ReleaseDate FROM Win32_BIOS")
-        For Each oReturn As Management.ManagementObject In s.Get()
-            Dim releaseDate As String = oReturn("ReleaseDate").ToString()
-            Return Management.ManagementDateTimeConverter.ToDateTime(releaseDate)
-        Next
+        Using s As New Management.ManagementObjectSearcher("SELECT ReleaseDate FROM Win32_BIOS")
+            Using results As Management.ManagementObjectCollection = s.Get()
+                For Each oReturn As Management.ManagementObject In results
+                    Dim releaseDate As String = oReturn("ReleaseDate").ToString()
+                    Return Management.ManagementDateTimeConverter.ToDateTime(releaseDate)
+                Next
+            End Using
+        End Using
         ' Nothing is Date.MinValue, so without a BIOS entry the age comes out huge and the museum
         ' text shows.
         Return Nothing

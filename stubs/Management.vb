@@ -5,14 +5,15 @@
 Namespace Global.System.Management
 
     Public Class ManagementObjectSearcher
+        Implements IDisposable
         Private ReadOnly m_query As String
 
         Public Sub New(ByVal queryString As String)
             m_query = queryString
         End Sub
 
-        Public Function [Get]() As List(Of ManagementObject)
-            Dim result As New List(Of ManagementObject)
+        Public Function [Get]() As ManagementObjectCollection
+            Dim result As New ManagementObjectCollection
             Dim datei As String = "/sys/class/dmi/id/bios_date"
             If m_query.EndsWith("FROM Win32_BIOS", StringComparison.OrdinalIgnoreCase) AndAlso IO.File.Exists(datei) Then
                 ' bios_date is MM/DD/YYYY; WMI gives dates in DMTF form, yyyymmddHHMMSS.mmmmmm+UUU.
@@ -21,6 +22,17 @@ Namespace Global.System.Management
             End If
             Return result
         End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
+    Public Class ManagementObjectCollection
+        Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObject
