@@ -68,6 +68,8 @@ Public Class CharGrid
                 Next
 
 
+                m_chars.Columns("Route").Visible = True
+
                 ' CellFormatting already shows "GF/KF" in these columns, so the KF columns are
                 ' hidden and the GF ones widened to hold both values.
                 m_chars.Columns("GF_von").HeaderText = "Start"
@@ -162,7 +164,7 @@ Public Class CharGrid
 
         ' This matches GF_von and GF_nach and appends the value of the next column. It relies on
         ' KF_von and KF_nach following directly in column order, e.g. GF 12 and KF 5 give "12/5".
-        If (m_chars.Columns(e.ColumnIndex).Name.StartsWith("GF_")) Then
+        If (Not m_slflag AndAlso m_chars.Columns(e.ColumnIndex).Name.StartsWith("GF_")) Then
 
             e.Value = String.Format("{0}/{1}", e.Value, m_chars.Rows(e.RowIndex).Cells(e.ColumnIndex + 1).Value)
             e.FormattingApplied = True
@@ -387,7 +389,7 @@ Public Class CharGrid
     End Property
 
     Private Sub m_chars_DataSourceChanged(sender As Object, e As EventArgs) Handles m_chars.DataSourceChanged
-        If (m_showallZombies) Then
+        If (Not m_showallZombies) Then
             CharsZombiesAusblenden()
         Else
             CharsZombiesEnblenden()

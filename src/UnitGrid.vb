@@ -98,7 +98,7 @@ Public Class UnitGrid
             If (CInt(m_unit.Rows(e.RowIndex).Cells(GF_nach_Index).Value) = 0) Then Exit Sub
             e.Value = GridsUserControl.CreateRouteString(m_unit.Rows(e.RowIndex))
             e.FormattingApplied = True
-        ElseIf (m_unit.Columns(e.ColumnIndex).Name.Contains("GF")) Then
+        ElseIf (Not m_slflag AndAlso m_unit.Columns(e.ColumnIndex).Name.Contains("GF")) Then
             With m_unit.Rows(e.RowIndex)
                 e.Value = $"{e.Value}/{.Cells(e.ColumnIndex + 1).Value}"
                 e.FormattingApplied = True
