@@ -111,8 +111,8 @@ Public Class CharHelper
     ''' <returns>die nächste freie CharakterNummer</returns>
     Public Function SearchNextFreeCharnumber(ByVal tabelle As String) As Integer
         ' A row is free only when both gp_ges and gp_ges_alt are 0. The first such row in table
-        ' order wins, not the lowest number. If no row qualifies, the value left by the previous
-        ' search is returned, which is 0 before any search has found a row.
+        ' order wins, not the lowest number. If no row qualifies, 0 is returned.
+        NextFreeUnitNummer = 0
         For Each dr As DataRow In m_charDS.Tables(tabelle).Rows
             If CInt(dr.Item("gp_ges")) = 0 Then
                 If CInt(dr.Item("gp_ges_alt")) = 0 Then
