@@ -55,9 +55,9 @@ Public Class CheckTruppen
     ''' otherwise.
     ''' </summary>
     Private Sub setcolors()
-        ' Warriors, riders and horses are checked as one sum, so units moved between these kinds
-        ' still show green; ships are not part of it.
-        If CInt(Me.k.Text) + CInt(Me.r.Text) + CInt(Me.p.Text) = CInt(Me.n_k.Text) + CInt(Me.n_r.Text) + CInt(Me.n_p.Text) Then
+        ' Warriors, riders and ships are checked as one sum, so units moved between these kinds
+        ' still show green.
+        If CInt(Me.k.Text) + CInt(Me.r.Text) + CInt(Me.s.Text) = CInt(Me.n_k.Text) + CInt(Me.n_r.Text) + CInt(Me.n_s.Text) Then
             Me.check_staerken.BackColor = Color.LightGreen
         Else
             Me.check_staerken.BackColor = Color.LightCoral
