@@ -25,10 +25,10 @@ Public Class CustomInstaller
         Dim configFilePath As String = System.IO.Path.Combine(targetFolder, "config.dat")
         If (System.IO.File.Exists(configFilePath)) Then
             Dim configContent = System.IO.File.ReadAllText(configFilePath)
-            ' Every occurrence of the default folder and the loopback address in config.dat is
-            ' replaced.
+            ' Every occurrence of the default folder in config.dat is replaced, and the
+            ' loopback address too when SERVERIP is given.
             configContent = configContent.Replace("C:\WELRIVIA.NET\", targetFolder)
-            configContent = configContent.Replace("127.0.0.1", serverIP)
+            If Not String.IsNullOrEmpty(serverIP) Then configContent = configContent.Replace("127.0.0.1", serverIP)
             System.IO.File.WriteAllText(configFilePath, configContent)
         Else
             ' A missing config.dat only shows a message; the install goes on.
