@@ -30,6 +30,9 @@ Public Class DBTablenameHelper
                 Dim key As String = CreateKey(check.tablename)
                 ' For repeated table names, only the first row read is kept.
                 If m_dbtablelist.ContainsKey(key) Then
+                    If m_dbtablelist(key).useDBFlag <> check.useDBFlag AndAlso Not doppelteTables.Contains(check.tablename) Then
+                        doppelteTables.Add(check.tablename)
+                    End If
                 Else
                     m_dbtablelist.Add(key, check)
                 End If
