@@ -89,7 +89,7 @@ Public Class DirectionConverter
 
     ''' <summary>
     ''' Breadth-first rings. Each field appears once, at its smallest distance, and the start field
-    ''' is never listed. Distance 2 on an open map gives 6 + 12 = 18 entries. Zero or a negative
+    ''' is listed first only when includeCenter is set. Distance 2 on an open map gives 6 + 12 = 18 entries. Zero or a negative
     ''' distance returns an empty list.
     ''' </summary>
     Public Shared Function GetAllNeighboursUpToDistance(start As MapCoord, distance As Integer, Optional includeCenter As Boolean = False) As List(Of Nachbar)
@@ -99,6 +99,7 @@ Public Class DirectionConverter
         visited.Add(start)
         If includeCenter Then
             Dim centerNachbar = New Nachbar(start, start, 0, Direction.NW)
+            allNeighbours.Add(centerNachbar)
         End If
 
         Dim current As New List(Of Nachbar)()
