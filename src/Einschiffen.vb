@@ -24,7 +24,11 @@ Public Class Einschiffen
         Dim x As Integer, y As Integer
         GFKFHelper.GetXY(GK.GF, GK.KF, x, y)
         Dim kartenFeld = maphelper.GetItem(New MapCoord(x, y))
-        If kartenFeld Is Nothing Or Not GelaendeTypConverter.IsEinsschiffbarFrom(kartenFeld) Then
+        If kartenFeld Is Nothing Then
+            Fehler.Warning = "Von diesem Gelände ist Einschiffen nicht möglich!"
+            Return False
+        End If
+        If Not GelaendeTypConverter.IsEinsschiffbarFrom(kartenFeld) Then
             Fehler.Warning = $"Von diesem Gelände {GelaendeTypConverter.GetName(kartenFeld.GelaendeTyp)} ist Einschiffen nicht möglich!"
             Return False
         End If
