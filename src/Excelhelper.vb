@@ -51,6 +51,7 @@ Public Class Excelhelper
     Public Sub saveandcloseSheet(ByVal ziehendesreich As String, ByVal month As Integer, ByVal gfkf As String)
         m_Workbook.Close()
         m_app.Workbooks.Close()
+        m_app.Quit()
         m_app = Nothing
     End Sub
 
@@ -73,6 +74,7 @@ Public Class Excelhelper
             If m_Workbook IsNot Nothing Then
                 m_Workbook.Close()
                 m_app.Workbooks.Close()
+                m_app.Quit()
             End If
             m_app = Nothing
         Catch

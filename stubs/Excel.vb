@@ -16,6 +16,12 @@ Namespace Global.Microsoft.Office.Interop.Excel
         Public ReadOnly Property Workbooks As Workbooks
         Public Property Visible As Boolean
         Public Property ActiveWorkbook As Workbook
+
+        ''' <summary>
+        ''' No Excel runs here, so there is nothing to end.
+        ''' </summary>
+        Public Sub Quit()
+        End Sub
     End Class
 
     Public Class ApplicationClass
