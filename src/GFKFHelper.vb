@@ -96,19 +96,17 @@ Public Class GFKFHelper
     Public Shared Sub GetXY(ByVal gf As Integer, ByVal kf As Integer, ByRef x As Integer, ByRef y As Integer)
         Init()
         Dim result() As Integer = Nothing
+        ' A miss leaves x and y as passed in, on every lookup of the field. Callers pass 0,0,
+        ' which they read as no position.
         If m_dictGFKF2XY.TryGetValue(BuildKey(gf, kf), result) Then
             x = result(0)
             y = result(1)
-        Else
-            ' A miss stores -1,-1, so later lookups of the same field return -1,-1, while this
-            ' first miss leaves x and y unchanged.
-            m_dictGFKF2XY.Add(BuildKey(gf, kf), New Integer() {-1, -1})
         End If
     End Sub
 
     Public Shared Function GetXY(ByVal feld As Feld) As MapCoord
         Dim x As Integer, y As Integer
-        ' An unknown field yields 0,0 on the first call and -1,-1 afterwards.
+        ' An unknown field yields 0,0.
         GetXY(feld.GF, feld.KF, x, y)
         Return (New MapCoord(x, y))
     End Function
