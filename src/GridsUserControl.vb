@@ -80,7 +80,7 @@ Public Class GridsUserControl
     ''' <param name="y">Navarius y-position der Figur</param>
     ''' <returns>String </returns>
     Public Shared Function CreateGFKFString(ByVal x As Integer, ByVal y As Integer) As String
-        Return String.Format(" → {0}/({1}", x, y)
+        Return String.Format(" → {0}/{1}", x, y)
     End Function
     ''' <summary>
     ''' erstellt zu einer Unit die Route aus ihren Koordinaten.
