@@ -10,7 +10,10 @@ Public Class Hexhelper
         Dim N = HexDistance(a, b)
         ' Equal coordinates return that one item directly, which avoids dividing by zero in i / N.
         If N = 0 Then
-            results.Add(maphelper.GetItem(a))
+            Dim item = maphelper.GetItem(a)
+            If item IsNot Nothing Then
+                results.Add(item)
+            End If
             Return results
         End If
         For i As Integer = 0 To N
