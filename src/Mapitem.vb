@@ -1028,6 +1028,7 @@ Public Class Mapitem
                     m_statusPicture.SetPixel(i, j, Color.FromArgb(0, 0, 0, 0))
                 Next
             Next
+            tmp_pic.Dispose()
             tmp_pic = Nothing
         End If
         Return m_statusPicture
@@ -1184,6 +1185,7 @@ Public Class Mapitem
         If Me.kf = 1 Then
             Dim fnt As Font = New System.Drawing.Font("Arial Teal", 8)
             pic.DrawString(Me.gf.ToString, fnt, Brushes.Black, 0, 12)
+            fnt.Dispose()
         End If
     End Sub
     ''' <summary>
