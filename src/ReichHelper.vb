@@ -77,11 +77,14 @@ Public Class ReichHelper
     Public m_num2view As New Dictionary(Of Integer, String)
     Public m_num2db As New Dictionary(Of Integer, String)
     ''' <summary>
-    ''' These maps are never cleared, and Dictionary.Add throws on a key already present. A second
-    ''' getlist on the same instance therefore throws, as does a handle list with a repeated name or
-    ''' number.
+    ''' These maps are cleared on each load, and Dictionary.Add throws on a key already present. A
+    ''' handle list with a repeated name or number therefore throws.
     ''' </summary>
     Private Sub Reiche_Load()
+        m_db2view.Clear()
+        m_view2db.Clear()
+        m_num2view.Clear()
+        m_num2db.Clear()
 
         For Each DBH As DBHandleitem In DBhandleHelper.getlist()
             ' Wichtig DBNamen verwenden
@@ -220,8 +223,8 @@ Public Class ReichHelper
         For Each selectRow As DataRow In Me.m_reichsDS.Table.Rows
             If CType(selectRow("DBName"), String) = iri.DBName Then
                 selectRow("Kuestenrecht") = iri.Kuestenrecht
-                selectRow("Reichsname") = iri.Reichsname
-                selectRow("Reichsnummer") = iri.Reichsnummer
+                selectRow("Reich") = iri.Reichsname
+                selectRow("nummer") = iri.Reichsnummer
                 selectRow("Wegerecht") = iri.Wegerecht
                 selectRow("Referenzreich") = iri.Referenzreich
                 selectRow("Flottenkey") = iri.Flottenkey
@@ -232,8 +235,8 @@ Public Class ReichHelper
         Dim DRow As DataRow = Me.m_reichsDS.Table.Rows.Add()
         DRow("Dbname") = iri.DBName
         DRow("Kuestenrecht") = iri.Kuestenrecht
-        DRow("Reichsname") = iri.Reichsname
-        DRow("Reichsnummer") = iri.Reichsnummer
+        DRow("Reich") = iri.Reichsname
+        DRow("nummer") = iri.Reichsnummer
         DRow("Wegerecht") = iri.Wegerecht
         DRow("Referenzreich") = iri.Referenzreich
         DRow("Flottenkey") = iri.Flottenkey
@@ -277,11 +280,9 @@ Public Class ReichHelper
     ''' </summary>
     Public Shared Function getReichsNummer(ByVal reich As String) As Integer
         Dim reichsname As String = ReichsnamenHelper.GetReichsname(reich).ToLower
-        For i As Integer = 0 To 12
-            Dim rn As ReichsNummern = CType(i, ReichsNummern)
-            Dim zw As String = rn.ToString.ToLower()
-            If zw.Equals(reichsname) Then
-                Return i
+        For Each zw As String In [Enum].GetNames(GetType(ReichsNummern))
+            If zw.ToLower().Equals(reichsname) Then
+                Return CInt([Enum].Parse(GetType(ReichsNummern), zw))
             End If
         Next
         Return -1
