@@ -32,6 +32,10 @@ Public Class Ruesten_Reparieren_BP
             ' Each point costs 50, e.g. 4 points cost 200. Empty or non-numeric text throws and
             ' lands in the Catch.
             Kosten = CInt(tb_reperatur.Text) * 50
+            ' Repair points cannot be negative; reset to 0 (re-fires TextChanged).
+            If Kosten < 0 Then
+                tb_reperatur.Text = "0"
+            End If
             ' Spending already planned counts against ReichsschatzAlt.
             If Kosten + Ruestungsmain.GetInstance.GesamteAusgaben > Ruestungsmain.GetInstance.ReichsschatzAlt Then
                 MsgBox("Soviel Geld habt ihr nicht mehr im Reichsschatz", MsgBoxStyle.OkOnly + MsgBoxStyle.OkOnly, "Staat pleite")
