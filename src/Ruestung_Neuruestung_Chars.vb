@@ -111,6 +111,7 @@ Public Class Ruestung_Neuruestung_Chars
             Ruestungsmain.GetInstance.Unithelper.saveToDS(temp)
         Catch ex As Exception
             MessageBox.Show("Fehler bei der Umwandlung von Eingabefeldern in Zahlen." + vbCrLf + ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         Me.Close()
     End Sub
