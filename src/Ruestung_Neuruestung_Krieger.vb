@@ -140,9 +140,9 @@ Public Class Ruestung_Neuruestung_Krieger
             preis_neue_ruestung = CInt(staerke.Text) * unitCRHelper.getpreis("K") + CInt(pferde.Text) * unitCRHelper.getpreis("P") + _
             CInt(lk.Text) * unitCRHelper.getpreis("LKP") + CInt(sk.Text) * unitCRHelper.getpreis("skp")
 
-            ' Strict less-than rejects a total that exactly reaches Kapazitaet_GS_max, whereas the
-            ' HF check in hf_TextChanged allows reaching the maximum.
-            Return preis_neue_ruestung + Ruestungsmain.GetInstance().KapazitaetTruppenInUse < Ruestungsmain.GetInstance().Kapazitaet_GS_max
+            ' A total that exactly reaches Kapazitaet_GS_max is allowed, as in the HF check in
+            ' hf_TextChanged.
+            Return preis_neue_ruestung + Ruestungsmain.GetInstance().KapazitaetTruppenInUse <= Ruestungsmain.GetInstance().Kapazitaet_GS_max
         Catch ex As Exception
             MessageBox.Show("Fehler bei der Umwandlung von Eingabefeldern in Zahlen." & vbCrLf & ex.Message, "Fehler", _
                             MessageBoxButtons.OK, MessageBoxIcon.Error)
