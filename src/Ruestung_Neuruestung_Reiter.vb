@@ -140,8 +140,8 @@ Public Class Ruestung_Neuruestung_Reiter
 
     ''' <summary>
     ''' Compares the cost of riders, horses, LK and SK, without HF, against the GS capacity. The sum
-    ''' must stay strictly below the maximum. Example: 900 in use with a maximum of 1000 rejects 100
-    ''' and accepts 99.
+    ''' may reach the maximum. Example: 900 in use with a maximum of 1000 accepts 100 and rejects
+    ''' 101.
     ''' </summary>
     Private Function checksum() As Boolean
         Dim preisgesamt As Integer = 0
@@ -152,7 +152,7 @@ Public Class Ruestung_Neuruestung_Reiter
                          +CInt(pferde.Text) * getpreis("P") + CInt(lk.Text) * getpreis("LKP") + _
                          CInt(sk.Text) * getpreis("skp")
 
-            Return (preisgesamt + Ruestungsmain.GetInstance.KapazitaetTruppenInUse < Ruestungsmain.GetInstance.Kapazitaet_GS_max)
+            Return (preisgesamt + Ruestungsmain.GetInstance.KapazitaetTruppenInUse <= Ruestungsmain.GetInstance.Kapazitaet_GS_max)
 
 
         Catch ex As Exception
@@ -176,11 +176,16 @@ Public Class Ruestung_Neuruestung_Reiter
     Private Sub hf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles hf.TextChanged
         If Not isinit Then Exit Sub
         ' HF is limited by its own capacity. Reaching the maximum exactly is still allowed.
-        If Ruestungsmain.GetInstance.KapazitaetHFInUse + CInt(hf.Text) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
-            MsgBox("Soviel HF könnt ihr hier nicht verrüsten", , "Kapazität HF erschöpft")
-            hf.Text = "0"
+        Try
+            If Ruestungsmain.GetInstance.KapazitaetHFInUse + CInt(hf.Text) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
+                MsgBox("Soviel HF könnt ihr hier nicht verrüsten", , "Kapazität HF erschöpft")
+                hf.Text = "0"
 
-        End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Fehler bei der Umwandlung von Eingabefeldern in Zahlen." + vbNewLine + ex.Message, _
+                    "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
     End Sub
 
