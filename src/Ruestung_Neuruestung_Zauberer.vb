@@ -136,6 +136,7 @@ Public Class Ruestung_Neuruestung_Zauberer
             End If
         Else
             ZB.Visible = False
+            ZB.Checked = False
             GP_akt.Text = CStr(4)
             GP_ges.Text = CStr(4)
         End If
