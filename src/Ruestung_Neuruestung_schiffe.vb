@@ -92,8 +92,8 @@ Public Class Ruestung_Neuruestung_schiffe
     End Sub
 
     ''' <summary>
-    ''' Sums cost without HF, which hf_TextChanged checks against its own limit. The test is strict:
-    ''' 900 in use plus 100 against a maximum of 1000 fails, so the cap itself can never be reached.
+    ''' Sums cost without HF, which hf_TextChanged checks against its own limit. The test allows the
+    ''' cap itself: 900 in use plus 100 against a maximum of 1000 passes.
     ''' </summary>
     Private Function checksum() As Boolean
 
@@ -104,7 +104,7 @@ Public Class Ruestung_Neuruestung_schiffe
             CType(Me.lk.Text, Integer) * unitCRHelper.getpreis("LKS") + _
             CType(Me.sk.Text, Integer) * unitCRHelper.getpreis("skS")
 
-            Return ausgaben + Ruestungsmain.GetInstance.KapazitaetTruppenInUse < _
+            Return ausgaben + Ruestungsmain.GetInstance.KapazitaetTruppenInUse <= _
                 Ruestungsmain.GetInstance.Kapazitaet_GS_max
 
         Catch ex As Exception
@@ -127,12 +127,18 @@ Public Class Ruestung_Neuruestung_schiffe
 
     Private Sub hf_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hf.TextChanged
         If Not isinit Then Return
-        ' Unlike checksum, this allows reaching the limit exactly: 9 in use plus 1 against a
+        ' Like checksum, this allows reaching the limit exactly: 9 in use plus 1 against a
         ' maximum of 10 passes.
-        If (Ruestungsmain.GetInstance.KapazitaetHFInUse + CType(hf.Text, Integer)) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
-            MsgBox("Soviel HF könnt ihr hier nicht verrüsten", MsgBoxStyle.OkOnly, "Kapazität HF erschöpft")
+        Try
+            If (Ruestungsmain.GetInstance.KapazitaetHFInUse + CType(hf.Text, Integer)) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
+                MsgBox("Soviel HF könnt ihr hier nicht verrüsten", MsgBoxStyle.OkOnly, "Kapazität HF erschöpft")
+                hf.Text = "0"
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Fehler bei der Umwandlung von Eingabefeldern in Zahlen." + ControlChars.NewLine + _
+                ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
             hf.Text = "0"
-        End If
+        End Try
     End Sub
 
     Private Sub lk_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lk.TextChanged
