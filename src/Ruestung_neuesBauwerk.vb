@@ -70,6 +70,7 @@ Public Class Ruestung_neuesBauwerk
             GFKFHelper.GetXY(CInt(tbGf.Text), CInt(tbKF.Text), gf, kf)
         Catch ex As Exception
             MessageBox.Show("Fehler bei der Umwandlung der Felder 'tbGf' oder 'tbKF' in Zahlen." & vbNewLine & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return False
         End Try
 
         item = WELRIVIA_MAIN.GetInstance.m_mapHelper(gf, kf)
