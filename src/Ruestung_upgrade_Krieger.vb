@@ -100,16 +100,15 @@ Public Class Ruestung_upgrade_Krieger
   End Sub
   ''' <summary>
   ''' Only troops, horses, LK and SK count against gold capacity, priced per unit. HF is checked
-  ''' separately, by count, against its own capacity. The sum plus capacity in use must stay
-  ''' strictly below the maximum. Example: with 300 in use and a max of 1000, a cost of 700 is
-  ''' rejected.
+  ''' separately, by count, against its own capacity. The sum plus capacity in use may reach the
+  ''' maximum. Example: with 300 in use and a max of 1000, a cost of 700 is accepted.
   ''' </summary>
   Private Function checksum() As Boolean
     Try
       Dim eingesetzt As Integer = CInt(Me.staerke.Text) * unitCRHelper.getpreis("K") + CInt(Me.pferde.Text) * unitCRHelper.getpreis("P") + _
                                      CInt(Me.lk.Text) * unitCRHelper.getpreis("LKP") + CInt(Me.sk.Text) * unitCRHelper.getpreis("skp")
 
-      Return (eingesetzt + Ruestungsmain.GetInstance().KapazitaetTruppenInUse < _
+      Return (eingesetzt + Ruestungsmain.GetInstance().KapazitaetTruppenInUse <= _
                   Ruestungsmain.GetInstance().Kapazitaet_GS_max)
 
     Catch ex As Exception
@@ -134,7 +133,11 @@ Public Class Ruestung_upgrade_Krieger
     If Not isinit Then
       Exit Sub
     End If
-    If (Ruestungsmain.GetInstance().KapazitaetHFInUse + CInt(Me.hf.Text)) > Ruestungsmain.GetInstance().Kapazitaet_HF_max Then
+    Dim anzahlHF As Integer
+    If Not Integer.TryParse(Me.hf.Text, anzahlHF) Then
+      Exit Sub
+    End If
+    If (Ruestungsmain.GetInstance().KapazitaetHFInUse + anzahlHF) > Ruestungsmain.GetInstance().Kapazitaet_HF_max Then
       MsgBox("Soviel HF könnt ihr hier nicht verrüsten", , "Kapazität HF erschöpft")
       Me.hf.Text = "0"
     End If
