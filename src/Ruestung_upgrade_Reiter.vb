@@ -170,9 +170,9 @@ Public Class Ruestung_upgrade_Reiter
 			Dim gsused As Integer = (CInt(staerke.Text) * unitCRHelper.getpreis("R")) + (CInt(pferde.Text) * unitCRHelper.getpreis("P")) + _
 			((CInt(lk.Text) * unitCRHelper.getpreis("LKP")) + (CInt(sk.Text) * unitCRHelper.getpreis("skp")))
 
-			' Strictly below the maximum, so an upgrade that would reach it exactly fails. With
-			' 900 in use and a maximum of 1000, a cost of 100 is refused.
-			Return (gsused + Ruestungsmain.GetInstance.KapazitaetTruppenInUse) < Ruestungsmain.GetInstance.Kapazitaet_GS_max
+			' An upgrade may reach the maximum exactly. With 900 in use and a maximum of 1000, a
+			' cost of 100 passes.
+			Return (gsused + Ruestungsmain.GetInstance.KapazitaetTruppenInUse) <= Ruestungsmain.GetInstance.Kapazitaet_GS_max
 		Catch ex As Exception
 			MessageBox.Show("Fehler bei der Umwandlung von Eingabefeldern in Zahlen." _
 			  & vbNewLine & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -195,8 +195,14 @@ Public Class Ruestung_upgrade_Reiter
 		If Not isinit Then
 			Return
 		End If
-		' Unlike the GS check, this limit is inclusive: reaching the maximum exactly is allowed.
-		If (Ruestungsmain.GetInstance.KapazitaetHFInUse + CInt(hf.Text)) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
+		Dim hfWert As Integer
+		Try
+			hfWert = CInt(hf.Text)
+		Catch ex As Exception
+			Return
+		End Try
+		' Like the GS check, this limit is inclusive: reaching the maximum exactly is allowed.
+		If (Ruestungsmain.GetInstance.KapazitaetHFInUse + hfWert) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
 			MsgBox("Soviel HF könnt ihr hier nicht verrüsten", MsgBoxStyle.OkOnly, "Kapazität HF erschöpft")
 			hf.Text = "0"
 		End If
