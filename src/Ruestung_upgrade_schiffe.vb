@@ -77,16 +77,22 @@ Public Class Ruestung_upgrade_schiffe
         Me.isinit = True
     End Sub
     ''' <summary>
-    ''' Capacity check for troops, horses, LK and SK; HF has its own limit in hf_TextChanged. The
-    ''' test is strict: with 90 in use, a max of 100 and entries costing 10, 100 &lt; 100 is false
-    ''' and the entry is rejected. The HF check uses &gt;, so there reaching the max exactly is
-    ''' allowed.
+    ''' Capacity check for troops, horses, LK and SK; HF has its own limit in hf_TextChanged. As in
+    ''' the HF check, reaching the max exactly is allowed: with 90 in use, a max of 100 and entries
+    ''' costing 10, 100 &lt;= 100 passes.
     ''' </summary>
     Private Function checksum() As Boolean
-        ' Every entry box must hold a whole number, because CInt throws on empty or non-numeric
-        ' text.
-        Dim TruppenCR As Integer = CInt(staerke.Text) * unitCRHelper.getpreis("S") + CInt(pferde.Text) * unitCRHelper.getpreis("P") + CInt(lk.Text) * unitCRHelper.getpreis("LKP") + CInt(sk.Text) * unitCRHelper.getpreis("skp")
-        Return (TruppenCR + Ruestungsmain.GetInstance.KapazitaetTruppenInUse) < Ruestungsmain.GetInstance.Kapazitaet_GS_max
+        ' An entry box with empty or non-numeric text counts as zero here.
+        Dim TruppenCR As Integer = ToInt(staerke.Text) * unitCRHelper.getpreis("S") + ToInt(pferde.Text) * unitCRHelper.getpreis("P") + ToInt(lk.Text) * unitCRHelper.getpreis("LKP") + ToInt(sk.Text) * unitCRHelper.getpreis("skp")
+        Return (TruppenCR + Ruestungsmain.GetInstance.KapazitaetTruppenInUse) <= Ruestungsmain.GetInstance.Kapazitaet_GS_max
+    End Function
+
+    Private Function ToInt(ByVal text As String) As Integer
+        Dim result As Integer
+        If Integer.TryParse(text, result) Then
+            Return result
+        End If
+        Return 0
     End Function
 
     Private Sub staerke_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles staerke.TextChanged
@@ -110,7 +116,7 @@ Public Class Ruestung_upgrade_schiffe
             Exit Sub
         End If
 
-        If Ruestungsmain.GetInstance.KapazitaetHFInUse + CInt(hf.Text) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
+        If Ruestungsmain.GetInstance.KapazitaetHFInUse + ToInt(hf.Text) > Ruestungsmain.GetInstance.Kapazitaet_HF_max Then
             MsgBox("Soviel HF könnt ihr hier nicht verrüsten", , "Kapazität HF erschöpft")
             hf.Text = "0"
         End If
