@@ -280,6 +280,7 @@ Partial Public Class Ruestungsmain
     Private Sub btn_krieger_neuruesten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_krieger_neuruesten.Click
         Dim neu As New Ruestung_Neuruestung_Krieger
         neu.ShowDialog()
+        neu.Dispose()
         ' The dialog result is not checked, so the form reloads even if the dialog was cancelled.
         refreshvalues()
     End Sub
@@ -287,12 +288,14 @@ Partial Public Class Ruestungsmain
     Private Sub btn_Reiter_Neuruestung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Reiter_Neuruestung.Click
         Dim neu As New Ruestung_Neuruestung_Reiter
         neu.ShowDialog()
+        neu.Dispose()
         refreshvalues()
     End Sub
 
     Private Sub btn_schiffe_neuruestung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_schiffe_neuruestung.Click
         Dim neu As New Ruestung_Neuruestung_Schiffe_Felder
         neu.ShowDialog()
+        neu.Dispose()
         refreshvalues()
     End Sub
 
@@ -313,6 +316,7 @@ Partial Public Class Ruestungsmain
             ' The stored unit's current values are handed to the dialog, which starts from them.
             Dim neu As New Ruestung_upgrade_Krieger(_unit.staerke, _unit.GF_von, _unit.KF_von, _unit.hf, _unit.LKP, _unit.SKP, _unit.Pferde, _unit.Garde, _unit.nummer)
             neu.ShowDialog()
+            neu.Dispose()
             refreshvalues()
         Else
             MsgBox("Es ist keine Zeile selektiert", MsgBoxStyle.OkOnly, "Hurga Hurga")
@@ -331,6 +335,7 @@ Partial Public Class Ruestungsmain
             _unit = WELRIVIA_MAIN.GetInstance.UnitHelper.getReiter(CInt(m_reitergrid.SelectedRows(0).Cells("GCRU_Nummer").Value))
             Dim neu As New Ruestung_upgrade_Reiter(_unit.staerke, _unit.GF_von, _unit.KF_von, _unit.hf, _unit.LKP, _unit.SKP, _unit.Pferde, _unit.Garde, _unit.nummer)
             neu.ShowDialog()
+            neu.Dispose()
             refreshvalues()
         Else
             MsgBox("Es ist keine Zeile selektiert", MsgBoxStyle.OkOnly, "Hurga Hurga")
@@ -350,6 +355,7 @@ Partial Public Class Ruestungsmain
             _unit = WELRIVIA_MAIN.GetInstance.UnitHelper.getSchiffe(CInt(m_schiffegrid.SelectedRows(0).Cells("GCSU_Nummer").Value))
             Dim neu As New Ruestung_upgrade_schiffe(_unit.staerke, _unit.GF_von, _unit.KF_von, _unit.hf, _unit.LKP, _unit.SKP, _unit.Pferde, _unit.Garde, _unit.nummer)
             neu.ShowDialog()
+            neu.Dispose()
             refreshvalues()
 
 
@@ -361,12 +367,14 @@ Partial Public Class Ruestungsmain
     Private Sub btn_zauberer_ruesten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_zauberer_ruesten.Click
         Dim neu As New Ruestung_Neuruestung_Zauberer
         neu.ShowDialog()
+        neu.Dispose()
         refreshvalues()
     End Sub
 
     Private Sub btn_char_ruesten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_char_ruesten.Click
         Dim neu As New Ruestung_Neuruestung_Chars
         neu.ShowDialog()
+        neu.Dispose()
         refreshvalues()
     End Sub
 
@@ -481,6 +489,7 @@ Partial Public Class Ruestungsmain
             CInt(m_grid_dmgBW.SelectedRows(0).Cells("GCDBW_BP_akt").Value), _
             CInt(m_grid_dmgBW.SelectedRows(0).Cells("GCDBW_BP_max").Value))
         neu.ShowDialog()
+        neu.Dispose()
         refreshvalues()
         getDMGBW()
     End Sub
@@ -499,6 +508,7 @@ Partial Public Class Ruestungsmain
     Private Sub btn_build_Bauwerk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_build_Bauwerk.Click
         Dim neu As New Ruestung_neuesBauwerk
         neu.ShowDialog()
+        neu.Dispose()
         refreshvalues()
     End Sub
 
