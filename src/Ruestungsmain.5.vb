@@ -78,6 +78,7 @@ Partial Public Class Ruestungsmain
                         unit.Kampfeinnahmen = unit.Kampfeinnahmen - loeschbed
                         unit.Kampfeinnahmen_alt = unit.Kampfeinnahmen_alt - loeschbed
                         keHelper.saveToDS(unit)
+                        loeschbed = 0
                         Exit For
 
                         'Wenn Einheit weniger Kampfeinnahmen als besatzung hatte, Einheit leeren.
