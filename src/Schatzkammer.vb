@@ -29,8 +29,9 @@ Public Class Schatzkammer
 
     Private Sub btn_sendGStoothers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_sendGStoothers.Click
         ' ShowDialog blocks this window until Schenkung is closed.
-        Dim frm As New Schenkung
-        frm.ShowDialog()
+        Using frm As New Schenkung
+            frm.ShowDialog()
+        End Using
     End Sub
 
     Private Sub btn_bilanzaufrufen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_bilanzaufrufen.Click
