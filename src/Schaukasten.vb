@@ -165,11 +165,8 @@ Public Class Databoss
     ''' </summary>
     Public ReadOnly Property ContainsListCollection As Boolean Implements IListSource.ContainsListCollection
         Get
-            ' True only when the first dataset holds exactly one table. Every other case falls
-            ' through to False.
-            If (GetFirstDataSet IsNot Nothing) AndAlso (GetFirstDataSet.Tables.Count = 1) Then
-                Return GetFirstDataSet.Tables.Count > 0
-            End If
+            ' GetList returns a flat row view of the table, so every case gives False.
+            Return False
         End Get
     End Property
 
@@ -235,7 +232,7 @@ Public Class Databoss
                 MessageBox.Show(String.Format("Connection string should start with 'Provider'. Da liegt wohl eine Verdrehung der Parameter vor: {0}", connectionString), "Databoss", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
 
-            If tableName.StartsWith("Select", StringComparison.OrdinalIgnoreCase) Then
+            If tableName IsNot Nothing AndAlso tableName.StartsWith("Select", StringComparison.OrdinalIgnoreCase) Then
                 If Debugger.IsAttached Then
                     Debugger.Break()
                 End If
