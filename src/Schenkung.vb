@@ -31,7 +31,7 @@ Class Schenkung
         Try
 
             ' Non-numeric input makes CInt throw, which the Catch below reports.
-            If (CInt(summe.Text) > CInt(Reichsschatz.Text)) Then
+            If (CInt(summe.Text) < 0 OrElse CInt(summe.Text) > CInt(Reichsschatz.Text)) Then
 
                 MsgBox("Dieser Betrag ist zu gross für eure Schatzkammer", vbOKOnly, "Das Feuer schmunzelt")
                 summe.Text = "0"
