@@ -59,34 +59,48 @@ Public Class SchiffsHelper
     If y Mod 2 <> 1 Then kf = y - 1 : gf = x Else gf = x - 1 : kf = y - 1
     GFKFHelper.GetGFKF(gf, kf, zielgf, zielkf)
     For Each result In m_Schiffslist
-      If result.auswertefeld.Contains(zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#NW")
+      If EnthaeltFeld(result.auswertefeld, zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#NW")
     Next
     If y Mod 2 <> 1 Then kf = y - 1 : gf = x + 1 Else kf = y - 1 : gf = x
     GFKFHelper.GetGFKF(gf, kf, zielgf, zielkf)
     For Each result In m_Schiffslist
-      If result.auswertefeld.Contains(zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#NO")
+      If EnthaeltFeld(result.auswertefeld, zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#NO")
     Next
     gf = x + 1 : kf = y
     GFKFHelper.GetGFKF(gf, kf, zielgf, zielkf)
     For Each result In m_Schiffslist
-      If result.auswertefeld.Contains(zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#O")
+      If EnthaeltFeld(result.auswertefeld, zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#O")
     Next
     If y Mod 2 <> 1 Then kf = y + 1 : gf = x + 1 Else kf = y + 1 : gf = x
     GFKFHelper.GetGFKF(gf, kf, zielgf, zielkf)
     For Each result In m_Schiffslist
-      If result.auswertefeld.Contains(zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#SO")
+      If EnthaeltFeld(result.auswertefeld, zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#SO")
     Next
     If y Mod 2 <> 1 Then kf = y + 1 : gf = x Else gf = x - 1 : kf = y + 1
     GFKFHelper.GetGFKF(gf, kf, zielgf, zielkf)
     For Each result In m_Schiffslist
-      If result.auswertefeld.Contains(zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#SW")
+      If EnthaeltFeld(result.auswertefeld, zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#SW")
     Next
     gf = x - 1 : kf = y
     GFKFHelper.GetGFKF(gf, kf, zielgf, zielkf)
     For Each result In m_Schiffslist
-      If result.auswertefeld.Contains(zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#W")
+      If EnthaeltFeld(result.auswertefeld, zielgf & "/" & zielkf) Then newlist.Add(result.nummer & "#W")
     Next
     Return newlist
+  End Function
+
+  ''' <summary>
+  ''' True if feld occurs in auswertefeld as a whole field, not bordered by further digits.
+  ''' </summary>
+  Private Shared Function EnthaeltFeld(ByVal auswertefeld As String, ByVal feld As String) As Boolean
+    Dim pos As Integer = auswertefeld.IndexOf(feld, StringComparison.Ordinal)
+    Do While pos >= 0
+      Dim endePos As Integer = pos + feld.Length
+      If (pos = 0 OrElse Not Char.IsDigit(auswertefeld(pos - 1))) AndAlso
+         (endePos >= auswertefeld.Length OrElse Not Char.IsDigit(auswertefeld(endePos))) Then Return True
+      pos = auswertefeld.IndexOf(feld, pos + 1, StringComparison.Ordinal)
+    Loop
+    Return False
   End Function
 
   ''' <summary>
