@@ -166,6 +166,8 @@ Public Class Start
             ' Display the countdown
             If minutesRemaining < 0 Then
                 lblCountDown.BackColor = Color.Red
+            Else
+                lblCountDown.ResetBackColor()
             End If
             lblCountDown.Text = minutesRemaining.ToString() & " Minuten"
         Else
@@ -292,12 +294,13 @@ Public Class Start
     Private Function getReichDBName() As String
         Panel1.BackColor = Color.Red
         btn_start.Enabled = False
+        Dim selectedReich As String = reich.Text
         'Clear reich collection
         reich.Items.Clear()
         'iterate on reichs
         For Each DBhandleitem As DBHandleitem In DBhandleHelper.getlist
             'Ist derrichtige reich dran
-            If reich.Text = DBhandleitem.Reichsname Then
+            If selectedReich = DBhandleitem.Reichsname Then
                 Return DBhandleitem.DBName
             End If
         Next
@@ -367,6 +370,7 @@ Public Class Start
         If files.Count = 0 Then
             reader.Close()
         Else
+            Try
             'copy files
             For Each line As String In files
                 ' Replace the {ServerIP} placeholder with the actual server IP
@@ -386,8 +390,10 @@ Public Class Start
                     Return ' Abbruch, wenn das Kopieren fehlgeschlagen ist
                 End If
             Next
+            Finally
             'close file
             reader.Close()
+            End Try
         End If
     End Sub
 #End Region
@@ -489,7 +495,9 @@ Public Class Start
 
         Dim dlg As OpenFileDialog = New OpenFileDialog()
         dlg.InitialDirectory = "C:\WELRIVIA.NET\__UEBERGABE_AN_SL__\"
-        dlg.ShowDialog()
+        If dlg.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
         con.ExtractData(dlg.FileName)
     End Sub
 
@@ -497,7 +505,9 @@ Public Class Start
         Dim con As New DBConnection
         Dim dlg As OpenFileDialog = New OpenFileDialog()
         dlg.InitialDirectory = "C:\WELRIVIA.NET\__UEBERGABE_AN_SL__\"
-        dlg.ShowDialog()
+        If dlg.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
         con.ExtractKorrekturData(dlg.FileName)
 
         MsgBox("Fertig", MsgBoxStyle.OkOnly, "Das Wasser wogt")
@@ -507,7 +517,9 @@ Public Class Start
         Dim con As New DBConnection
         Dim dlg As OpenFileDialog = New OpenFileDialog()
         dlg.InitialDirectory = "C:\WELRIVIA.NET\__UEBERGABE_AN_SL__\"
-        dlg.ShowDialog()
+        If dlg.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
         con.ExtractDataBasics(dlg.FileName)
     End Sub
 
