@@ -56,6 +56,7 @@ Public Class Teleportpunkte
 
     Private Sub btn_ok_Click(sender As Object, e As EventArgs) Handles btn_ok.Click
         Dim xy() As String = cbo_felder.Text.Split("#"c)
+        If xy.Length < 3 Then Exit Sub
         ' Parts 1 and 2 are the raw coordinates appended in the Load handler.
         WELRIVIA_MAIN.GetInstance.TeleportpunktX = xy(1)
         WELRIVIA_MAIN.GetInstance.TeleportpunktY = xy(2)
