@@ -6,9 +6,6 @@ Public Class UI_Folienzugsetting
     Private Sub btn_setlayer_Click(sender As Object, e As EventArgs) Handles btn_setlayer.Click
         Try
 
-            ' Set before any input is read, so it stays True even if a later step throws and the
-            ' dialog stays open.
-            WELRIVIA_MAIN.GetInstance().FolienzugIsActive = True
             Dim FolienZug = New Folienzugsettingitem
             FolienZug.FarbeChars = Farbe_Chars.Text
             FolienZug.FarbeKreaturen = Farbe_Kreaturen.Text
@@ -31,12 +28,15 @@ Public Class UI_Folienzugsetting
 
             Cursor = Cursors.WaitCursor
             WELRIVIA_MAIN.GetInstance().m_drawingObject.FolienZug(FolienZug)
+            ' Set only after a successful redraw.
+            WELRIVIA_MAIN.GetInstance().FolienzugIsActive = True
             Cursor = Cursors.Default
             ' Reached only after a successful redraw; on any error the dialog stays open for
             ' correction.
             Me.Close()
 
         Catch ex As Exception
+            Cursor = Cursors.Default
             MessageBox.Show("Fehler bei der Umwandlung von Eingabefeldern in Zahlen." + ControlChars.NewLine + ex.Message, _
                        "Fehler", _
                        MessageBoxButtons.OK, _
