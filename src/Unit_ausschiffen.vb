@@ -85,16 +85,22 @@ Public Class Unit_ausschiffen
         Dim GF As Integer = 0
         Dim KF As Integer = 0
         Dim s() As String = cboFelder.Text.Split("/"c)
-        GF = CInt(s(0))
-        KF = CInt(s(1))
+        If s.Length < 2 OrElse Not Integer.TryParse(s(0), GF) OrElse Not Integer.TryParse(s(1), KF) Then
+            Exit Sub
+        End If
+        Dim gefunden As Boolean = False
 
         For Each ziel In ilist
             If ziel.gf = GF And ziel.kf = KF Then
                 'Gefunden und weg damit
+                gefunden = True
                 Exit For
             End If
 
         Next
+        If Not gefunden Then
+            Exit Sub
+        End If
 
         Dim BP As Integer = 0
         Dim HS As Integer = 0
