@@ -95,7 +95,7 @@ Partial Class Unit_einschiffen
         Me.AutoScroll = True
         Me.AutoSize = True
         Me.BackColor = System.Drawing.SystemColors.ButtonShadow
-        Me.CancelButton = Me.btn_action
+        Me.CancelButton = Me.Button3
         Me.ClientSize = New System.Drawing.Size(369, 182)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblUnit)
