@@ -152,8 +152,8 @@ Public Class Unit_fusionieren
 
                         flotte.Sonstiges = String.Format("Schiffswechsel von: {0}", trg.nummer)
 
+                        ulogic.saveToDS(flotte)
                     End If
-                    ulogic.saveToDS(flotte)
 
                 Next
 
