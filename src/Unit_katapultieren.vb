@@ -24,6 +24,8 @@ Public Class Unit_katapultieren
     ''' passed in.
     ''' </summary>
     Private ui As New unititem
+    Private lk_used As Integer
+    Private sk_used As Integer
     ''' <summary>
     ''' Lists target fields as "gf/kf#1KF" for the first ring round the unit and "gf/kf#2KF" for the
     ''' second, e.g. "12/7#1KF". "LK" gets only the first ring; any other type text gets both.
@@ -153,7 +155,7 @@ Public Class Unit_katapultieren
                 End If
                 ' Any type text other than "LK", an empty one included, is checked against SKP.
                 If Kataart1.Text = "LK" Then
-                    If CInt(kata_anz1.Text) > ui.LKP Then
+                    If CInt(kata_anz1.Text) + lk_used > ui.LKP Then
                         MsgBox("Soviele leichte Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         ' Resetting the count to 0 means the row is skipped if the button is
                         ' pressed again.
@@ -161,7 +163,7 @@ Public Class Unit_katapultieren
                         Exit Sub
                     End If
                 Else
-                    If CInt(kata_anz1.Text) > ui.SKP Then
+                    If CInt(kata_anz1.Text) + sk_used > ui.SKP Then
                         MsgBox("Soviele schwere Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz1.Text = "0"
                         Exit Sub
@@ -172,6 +174,8 @@ Public Class Unit_katapultieren
                 ' Adds "#<count><type>#<target>", e.g. "#3LK#12/7#1KF".
                 ui.Befehl_ang = ui.Befehl_ang & "#" & kata_anz1.Text & Kataart1.Text & "#" & ziel1.Text
                 WELRIVIA_MAIN.GetInstance().UnitHelper.saveToDS(ui)
+                If Kataart1.Text = "LK" Then lk_used += CInt(kata_anz1.Text) Else sk_used += CInt(kata_anz1.Text)
+                kata_anz1.Text = "0"
             End If
             If CInt(kata_anz2.Text) > 0 Then
                 If ziel2.Text.Length < 3 Then
@@ -179,13 +183,13 @@ Public Class Unit_katapultieren
                     Exit Sub
                 End If
                 If Kataart2.Text = "LK" Then
-                    If CInt(kata_anz2.Text) > ui.LKP Then
+                    If CInt(kata_anz2.Text) + lk_used > ui.LKP Then
                         MsgBox("Soviele leichte Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz2.Text = "0"
                         Exit Sub
                     End If
                 Else
-                    If CInt(kata_anz2.Text) > ui.SKP Then
+                    If CInt(kata_anz2.Text) + sk_used > ui.SKP Then
                         MsgBox("Soviele schwere Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz2.Text = "0"
                         Exit Sub
@@ -193,6 +197,8 @@ Public Class Unit_katapultieren
                 End If
                 ui.Befehl_ang = ui.Befehl_ang & "#" & kata_anz2.Text & Kataart2.Text & "#" & ziel2.Text
                 WELRIVIA_MAIN.GetInstance().UnitHelper.saveToDS(ui)
+                If Kataart2.Text = "LK" Then lk_used += CInt(kata_anz2.Text) Else sk_used += CInt(kata_anz2.Text)
+                kata_anz2.Text = "0"
             End If
             If CInt(kata_anz3.Text) > 0 Then
                 If ziel3.Text.Length < 3 Then
@@ -200,13 +206,13 @@ Public Class Unit_katapultieren
                     Exit Sub
                 End If
                 If Kataart3.Text = "LK" Then
-                    If CInt(kata_anz3.Text) > ui.LKP Then
+                    If CInt(kata_anz3.Text) + lk_used > ui.LKP Then
                         MsgBox("Soviele leichte Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz3.Text = "0"
                         Exit Sub
                     End If
                 Else
-                    If CInt(kata_anz3.Text) > ui.SKP Then
+                    If CInt(kata_anz3.Text) + sk_used > ui.SKP Then
                         MsgBox("Soviele schwere Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz3.Text = "0"
                         Exit Sub
@@ -214,6 +220,8 @@ Public Class Unit_katapultieren
                 End If
                 ui.Befehl_ang = ui.Befehl_ang & "#" & kata_anz3.Text & Kataart3.Text & "#" & ziel3.Text
                 WELRIVIA_MAIN.GetInstance().UnitHelper.saveToDS(ui)
+                If Kataart3.Text = "LK" Then lk_used += CInt(kata_anz3.Text) Else sk_used += CInt(kata_anz3.Text)
+                kata_anz3.Text = "0"
             End If
             If CInt(kata_anz4.Text) > 0 Then
                 If ziel4.Text.Length < 3 Then
@@ -221,13 +229,13 @@ Public Class Unit_katapultieren
                     Exit Sub
                 End If
                 If Kataart4.Text = "LK" Then
-                    If CInt(kata_anz4.Text) > ui.LKP Then
+                    If CInt(kata_anz4.Text) + lk_used > ui.LKP Then
                         MsgBox("Soviele leichte Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz4.Text = "0"
                         Exit Sub
                     End If
                 Else
-                    If CInt(kata_anz4.Text) > ui.SKP Then
+                    If CInt(kata_anz4.Text) + sk_used > ui.SKP Then
                         MsgBox("Soviele schwere Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz4.Text = "0"
                         Exit Sub
@@ -235,6 +243,8 @@ Public Class Unit_katapultieren
                 End If
                 ui.Befehl_ang = ui.Befehl_ang & "#" & kata_anz4.Text & Kataart4.Text & "#" & ziel4.Text
                 WELRIVIA_MAIN.GetInstance().UnitHelper.saveToDS(ui)
+                If Kataart4.Text = "LK" Then lk_used += CInt(kata_anz4.Text) Else sk_used += CInt(kata_anz4.Text)
+                kata_anz4.Text = "0"
             End If
             If CInt(kata_anz5.Text) > 0 Then
                 If ziel5.Text.Length < 3 Then
@@ -242,13 +252,13 @@ Public Class Unit_katapultieren
                     Exit Sub
                 End If
                 If Kataart5.Text = "LK" Then
-                    If CInt(kata_anz5.Text) > ui.LKP Then
+                    If CInt(kata_anz5.Text) + lk_used > ui.LKP Then
                         MsgBox("Soviele leichte Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz5.Text = "0"
                         Exit Sub
                     End If
                 Else
-                    If CInt(kata_anz5.Text) > ui.SKP Then
+                    If CInt(kata_anz5.Text) + sk_used > ui.SKP Then
                         MsgBox("Soviele schwere Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz5.Text = "0"
                         Exit Sub
@@ -256,6 +266,8 @@ Public Class Unit_katapultieren
                 End If
                 ui.Befehl_ang = ui.Befehl_ang & "#" & kata_anz5.Text & Kataart5.Text & "#" & ziel5.Text
                 WELRIVIA_MAIN.GetInstance().UnitHelper.saveToDS(ui)
+                If Kataart5.Text = "LK" Then lk_used += CInt(kata_anz5.Text) Else sk_used += CInt(kata_anz5.Text)
+                kata_anz5.Text = "0"
             End If
             If CInt(kata_anz6.Text) > 0 Then
                 If ziel6.Text.Length < 3 Then
@@ -263,13 +275,13 @@ Public Class Unit_katapultieren
                     Exit Sub
                 End If
                 If Kataart6.Text = "LK" Then
-                    If CInt(kata_anz6.Text) > ui.LKP Then
+                    If CInt(kata_anz6.Text) + lk_used > ui.LKP Then
                         MsgBox("Soviele leichte Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz6.Text = "0"
                         Exit Sub
                     End If
                 Else
-                    If CInt(kata_anz6.Text) > ui.SKP Then
+                    If CInt(kata_anz6.Text) + sk_used > ui.SKP Then
                         MsgBox("Soviele schwere Katapulte habt ihr nicht !", MsgBoxStyle.OkOnly, "Information")
                         kata_anz6.Text = "0"
                         Exit Sub
