@@ -56,7 +56,7 @@ Public Class Unit_sitztab
       dest.staerke_alt = 0
       dest.hf_alt = 0
       dest.Pferde_alt = 0
-      dest.Pferde = dest.staerke
+      dest.Pferde = dest.Pferde + dest.staerke
       dest.befehl_bew &= "#AGV:" & String.Format("{0}", source.nummer)
       ' The new unit's movement points are capped at 9, both the maximum and the current value.
       dest.BP_Max = 9
