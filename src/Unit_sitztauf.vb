@@ -16,11 +16,13 @@ Public Class Unit_sitztauf
         If m_src.aufFlotte <> "" Then
             MessageBox.Show("Diese Einheit sitzt auf einem Schiff. Bitte erst von diesem Schiff herunter bewegen, bevor sie in Krieger umgewandelt werden kann.", "Hinweis", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Exit Sub
         End If
 
         If m_src.LKP > 0 Or m_src.SKP > 0 Then
             MessageBox.Show("Diese Einheit bedient Katapulte. Die können nicht einfach wegreiten, sonst sind die Katapulte weg.", "Hinweis", Windows.Forms.MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Exit Sub
         End If
 
         'Reiter
