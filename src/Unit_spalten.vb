@@ -10,6 +10,7 @@ Public Class Unit_spalten
         m_isinit = True
         Dim ui = WELRIVIA_MAIN.GetInstance().UnitHelper.getitem(0)
 
+        If ui Is Nothing Then Exit Sub
         ' Units numbered 300 to 399 may be split even while on a fleet; any other unit on a fleet
         ' gets this message instead.
         If (ui.nummer < 300 Or ui.nummer > 399) And ui.aufFlotte <> "" Then
@@ -17,7 +18,6 @@ Public Class Unit_spalten
             Me.Close()
         End If
 
-        If ui Is Nothing Then Exit Sub
         m_ui = ui
         org_nummer.Text = CStr(ui.nummer)
         org_staerke.Text = CStr(ui.staerke)
@@ -308,8 +308,8 @@ Public Class Unit_spalten
             Dim srcui = CInt(org_nummer.Text)
             Dim grid_x As Integer
             Dim grid_y As Integer
-            ' The map cell comes from the original's GF_von/KF_von, not from its destination.
-            GFKFHelper.GetXY(m_ui.GF_von, m_ui.KF_von, grid_x, grid_y)
+            ' The map cell comes from the new unit's GF_von/KF_von, where it was placed.
+            GFKFHelper.GetXY(trenneinh.GF_von, trenneinh.KF_von, grid_x, grid_y)
             Dim mi = New Mapitem
             mi = WELRIVIA_MAIN.GetInstance().m_mapHelper(grid_x, grid_y)
             If (mi IsNot Nothing) Then
