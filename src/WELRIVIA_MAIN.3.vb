@@ -472,7 +472,7 @@ Partial Public Class WELRIVIA_MAIN
             End If
             ' Only strings longer than three characters are checked, so a bare "105" is ignored
             ' while "#105" is read. If neither flag ends up set, no load marker is added.
-            If (unitrow("auf_Flotte").ToString.Length > 3) Then
+            If (unitrow("auf_Flotte").ToString.Length > 3) AndAlso CInt(unitrow("Hf")) <> 0 Then
                 checkBeladung(CStr(unitrow("auf_Flotte")), HasKrieger, HasReiter)
                 If HasKrieger AndAlso HasReiter Then
                     increaseUnitinMap("schiffemkur", x, y, 1)
