@@ -104,6 +104,10 @@ Public Class Zauber_Wandeinreissen
                 MsgBox("Bitte GP auswählen", MsgBoxStyle.Information, "Die Luft lacht")
                 Exit Sub
             End If
+            If CInt(GP_kosten.Text) > Me.m_src.gp_akt Then
+                MsgBox("Nicht genügend GP", MsgBoxStyle.Information, "Die Luft lacht")
+                Exit Sub
+            End If
             'aktualisieren
             Me.m_src.Befehl_magie = Me.m_src.Befehl_magie & String.Format("#ZW:{0}/{1},{2}KF,{3}", selectedNachbar.destination.GF, selectedNachbar.destination.KF, selectedNachbar.distance, Richtung.Text)
             Me.m_src.gp_akt = Me.m_src.gp_akt - CInt(GP_kosten.Text)

@@ -125,6 +125,11 @@ Public Class Zauber_Wanderrichten
                 Exit Sub
             End If
 
+            If CInt(GP_kosten.Text) > Me.m_src.gp_akt Then
+                MsgBox("Nicht genügend GP", MsgBoxStyle.Information, "Die Luft lacht")
+                Exit Sub
+            End If
+
 
             '--------------Befehl utf-8------------------------
             Me.m_src.Befehl_magie &= String.Format("#EW:{0}/{1},{2}KF,{3}",
