@@ -24,7 +24,7 @@ Public Class Zugreihenfolge
                     'aktueller Monat grün markieren!
                     row.DefaultCellStyle.BackColor = System.Drawing.Color.LightGreen
 
-                    Dim reichsname = CStr(row.Cells("Reich").Value)
+                    Dim reichsname = Convert.ToString(row.Cells("Reich").Value)
                     If Not String.IsNullOrEmpty(reichsname) Then
                         'Reich markieren
                         Dim reichID = ReichHelper.getReichsNummer(reichsname)
