@@ -61,6 +61,7 @@ Public Class drawing
         Dim blackCoverOcean As New SolidBrush(Color.FromArgb(255, 2, 0, 6))
         Dim tempMapitem As Mapitem
         g.FillRectangle(blackCoverOcean, ocean)
+        blackCoverOcean.Dispose()
 
         ' Tiles are drawn in enumeration order; where tiles overlap, the later one covers the
         ' earlier.
@@ -118,6 +119,7 @@ Public Class drawing
         Next
 
 
+        p.Dispose()
         m_map.Map = map1
 
 
@@ -162,6 +164,7 @@ Public Class drawing
         Dim s As Brush = Brushes.Black
 
 
+        Try
         For Each d In WELRIVIA_MAIN.GetInstance().m_unitDS.AllTables
             ' Reset for every table, so tables other than the four names are skipped even though
             ' colour and offsets keep the previous table's values.
@@ -186,6 +189,7 @@ Public Class drawing
                     ' line and no label.
                     If CInt(dr("HF")) > 0 Or CInt(dr("HF_alt")) > 0 Then
 
+                        If p IsNot Nothing Then p.Dispose()
                         p = New Pen(biascolor, tempLinestyle)
                         ' The start field comes from gf_von and KF_von. Only values from 1 to 8999
                         ' count. Anything else leaves uoz_nach empty, so no number label is drawn
@@ -446,7 +450,11 @@ Public Class drawing
         Next
 
 
-        g.Dispose()
+        Finally
+            g.Dispose()
+            f.Dispose()
+            If p IsNot Nothing Then p.Dispose()
+        End Try
         m_map.Refresh()
 
     End Sub
