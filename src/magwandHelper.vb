@@ -83,13 +83,13 @@ Public Class magwandHelper
         getlist()
     End Sub
     ''' <summary>
-    ''' Rows are matched against the ReichsName of the running WELRIVIA_MAIN instance. All of them are
+    ''' Rows are matched against the given reichsname. All of them are
     ''' deleted, saved and the list reloaded.
     ''' </summary>
     Public Sub clearReichsWaende(ByVal reichsname As String)
         clearList()
         For Each DSRow As DataRow In Me.m_magwandDS.Table.Rows
-            If CType(DSRow("Reich"), String) = WELRIVIA_MAIN.GetInstance().ReichsName Then
+            If CType(DSRow("Reich"), String) = reichsname Then
                 DSRow.Delete()
             End If
         Next
