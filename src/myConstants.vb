@@ -83,6 +83,7 @@ Public Class myConstants
         TempPath = GetValue("TempPath")
         Documentpath = GetValue("Documentpath")
         ZipRueckgabePath = GetValue("ZipRueckgabePath")
+        ReichZipDBPath = GetValue("ReichZipDBPath")
         NewsPath = GetValue("NewsPath")
         ServerIP = GetValue("ServerIP")
     End Sub
