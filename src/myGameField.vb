@@ -98,6 +98,7 @@ Public Class myGameField
     ''' map.
     ''' </summary>
     Public Sub CreateMapOverlay()
+        DestroyMapOverlay()
         Me.MapOverlay = New Bitmap(Me.Map.Width, Me.Map.Height)
         For x As Integer = 0 To MapOverlay.Width - 1 Step 1
             For y As Integer = 0 To MapOverlay.Height - 1 Step 1
@@ -118,7 +119,14 @@ Public Class myGameField
 
 
     Public Sub DestroyMapOverlay()
+        If Not (Me._mapOverlay Is Nothing) Then
+            Me._mapOverlay.Dispose()
+        End If
         Me._mapOverlay = Nothing
+    End Sub
+
+    Private Sub OnMyDisposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+        m_toolTip.Dispose()
     End Sub
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
