@@ -67,21 +67,17 @@ Public Class ruestung_ruestortHelper
     ''' </summary>
     Public Sub saveToDS(ByVal iri As ruestungsitemruestort)
 
-        ' Any exception while reading a row's id or saving ends the call silently. In that case no
-        ' row is inserted and the caller is not told.
+        ' Any exception while reading a row's id or saving is passed on to the caller. In that case
+        ' no row is inserted.
         For Each selectRow As DataRow In Me.m_ruestung_ruestortDS.Table.Rows
-            Try
-                If CType(selectRow("id"), Integer) = iri.id Then
-                    selectRow("bp_rep") = iri.bp_rep
-                    selectRow("bp_up") = iri.bp_up
-                    selectRow("gf") = iri.gf
-                    selectRow("kf") = iri.kf
-                    Me.m_ruestung_ruestortDS.Update()
-                    Exit Sub
-                End If
-            Catch
+            If CType(selectRow("id"), Integer) = iri.id Then
+                selectRow("bp_rep") = iri.bp_rep
+                selectRow("bp_up") = iri.bp_up
+                selectRow("gf") = iri.gf
+                selectRow("kf") = iri.kf
+                Me.m_ruestung_ruestortDS.Update()
                 Exit Sub
-            End Try
+            End If
 
         Next
         ' Reached only when no row has a matching id. id is not set, so the new row keeps the
