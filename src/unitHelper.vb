@@ -79,14 +79,14 @@ Public Class unitHelper
 		For Each r As DataRow In m_unitDS.Tables(DBConnection.getTablename(src_nummer)).Rows
 			If CInt(r("nummer")) = src_nummer Then
 				r("HF") = CInt(r("HF")) - hf
-				r("spaltetab") = CStr(r("spaltetab")) & "#HFT:" & CStr(trg_nummer)
+				r("spaltetab") = If(IsDBNull(r("spaltetab")), "", CStr(r("spaltetab"))) & "#HFT:" & CStr(trg_nummer)
 				Exit For
 			End If
 		Next
 		For Each r As DataRow In m_unitDS.Tables(DBConnection.getTablename(trg_nummer)).Rows
 			If CInt(r("nummer")) = trg_nummer Then
 				r("HF") = CInt(r("HF")) + hf
-				r("spaltetab") = CStr(r("spaltetab")) & "#HFT:" & CStr(src_nummer)
+				r("spaltetab") = If(IsDBNull(r("spaltetab")), "", CStr(r("spaltetab"))) & "#HFT:" & CStr(src_nummer)
 				Exit For
 			End If
 
@@ -135,7 +135,14 @@ Public Class unitHelper
 			End If
 		Next
 		' Neue Datenzeile in den Gridview erzeugen 
-		therow = dgv.Rows.Add()
+		Dim cm As CurrencyManager = Nothing
+		If dgv.DataSource Is Nothing Then
+			therow = dgv.Rows.Add()
+		Else
+			cm = CType(dgv.BindingContext(dgv.DataSource, dgv.DataMember), CurrencyManager)
+			cm.AddNew()
+			therow = cm.Position
+		End If
 
 		' The new grid row gets nummer first and then the remaining cells. No explicit Return
 		' follows, so this path yields False.
@@ -143,6 +150,9 @@ Public Class unitHelper
 		dgrow.Cells("nummer").Value = iui.nummer
 		FillGridRow(dgrow, iui, True)
 		dgv.EndEdit()
+		If cm IsNot Nothing Then
+			cm.EndCurrentEdit()
+		End If
 		m_unitDS.Update()
 	End Function
 
