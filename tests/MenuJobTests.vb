@@ -49,10 +49,15 @@ Public Class MenuJobTests
                         dlg.summe.Text = "zwanzig"
                         texts.AddRange(World.Answering(Sub() dlg.btn_sendGStoothers.PerformClick(), DialogResult.OK))
                         Assert.Equal("0", Sql(Realm, "SELECT count(*) FROM Schenkungen WHERE schenkung_anID = 'Yaromo'"))
+                        dlg.summe.Text = "-50"
+                        texts.AddRange(World.Answering(Sub() dlg.btn_sendGStoothers.PerformClick(), DialogResult.OK))
+                        Assert.Equal("0", Sql(Realm, "SELECT count(*) FROM Schenkungen WHERE schenkung_anID = 'Yaromo'"))
                         dlg.summe.Text = "120"
                         dlg.btn_sendGStoothers.PerformClick()
                     End Sub))
-            Assert.StartsWith("Fehler: Fehler bei der Umwandlung von Eingabefeldern in Zahlen.", Assert.Single(texts))
+            Assert.Equal(2, texts.Count)
+            Assert.StartsWith("Fehler: Fehler bei der Umwandlung von Eingabefeldern in Zahlen.", texts(0))
+            Assert.Equal("Das Feuer schmunzelt: Dieser Betrag ist zu gross für eure Schatzkammer", texts(1))
             Assert.Equal("1|120|Yaromo|Theostelos", Sql(Realm, "SELECT monat || '|' || schenkung_an || '|' || schenkung_anID || '|' || schenkung_bekommenID FROM Schenkungen WHERE schenkung_anID = 'Yaromo'"))
             Assert.Equal($"{CInt(vorher(0)) - 120}|{CInt(vorher(1)) + 120}", Sql(Realm, "SELECT Reichschatz || '|' || schenkung_getaetigt FROM Schatzkammer WHERE monat = 1"))
         Finally

@@ -86,8 +86,8 @@ Friend Module Moves
 End Module
 
 ''' <summary>
-''' The unit actions of the movement phase (issue 18, jobs 35-37, 43-45, 47, 49), each through the
-''' main window's own buttons with the unit selected in its grid tab.
+''' The unit actions of the movement phase, each through the main window's own buttons
+''' with the unit selected in its grid tab.
 ''' </summary>
 Public Class MovementTests
     Public Sub New()
@@ -198,6 +198,22 @@ Public Class MovementTests
                           Assert.Equal({"Information: Soviele leichte Katapulte habt ihr nicht !"}, texts)
                           Assert.EndsWith("#1KF", ziel)
                           Assert.Equal("#2LK#" & ziel, Stored("Krieger", 102)("Befehl_ang"))
+                          ' Two rows that together ask for 3 of the 2: the second is refused, the
+                          ' first is stored once, also when the button is pressed again.
+                          World.WhileModal(Of Unit_katapultieren)(Sub() main.btn_katapultieren.PerformClick(),
+                              Sub(dlg)
+                                  dlg.Kataart1.SelectedItem = "LK"
+                                  dlg.ziel1.SelectedIndex = 0
+                                  dlg.kata_anz1.Text = "1"
+                                  dlg.Kataart2.SelectedItem = "LK"
+                                  dlg.ziel2.SelectedIndex = 0
+                                  dlg.kata_anz2.Text = "2"
+                                  texts = World.Answering(Sub() dlg.btn_action.PerformClick(), DialogResult.OK)
+                                  dlg.kata_anz2.Text = "1"
+                                  dlg.btn_action.PerformClick()
+                              End Sub)
+                          Assert.Equal({"Information: Soviele leichte Katapulte habt ihr nicht !"}, texts)
+                          Assert.Equal($"#2LK#{ziel}#1LK#{ziel}#1LK#{ziel}", Stored("Krieger", 102)("Befehl_ang"))
                       End Sub, "Krieger")
     End Sub
 

@@ -34,6 +34,10 @@ Public Class StartWindowTests
                 Assert.Equal("3", start.lblMonat.Text)
                 Assert.Equal("-90 Minuten", start.lblCountDown.Text)
                 Assert.Equal(System.Drawing.Color.Red, start.lblCountDown.BackColor)
+                ' The next turn is on time again.
+                WriteInfos(infos, "4", 30, Date.Now)
+                start.m_infos.PerformClick()
+                Assert.NotEqual(System.Drawing.Color.Red, start.lblCountDown.BackColor)
             End Using
         Finally
             File.WriteAllBytes(events, eventsBefore)
