@@ -1,8 +1,8 @@
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' The administration menu and the army grids' filter of issue 15, each from the main window after
-''' the login: fiefs (job 23), window settings (24), map reload (25), "Show Zombies" (34).
+''' The administration menu and the army grids' filter, each from the main window after the login:
+''' fiefs, window settings, map reload, "Show Zombies".
 ''' </summary>
 Public Class AdministrationTests
     Public Sub New()

@@ -4,9 +4,9 @@ Imports System.Reflection
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' Administration, map and grids (issue 18): bestiary (job 21), realm administration (22), quit
-''' (27), zoom (29), countdown (30), field info (31), picking a unit on a field (32) and the route
-''' of a selected unit (33), each from the main window after the login.
+''' Administration, map and grids: bestiary, realm administration, quit, zoom, countdown, field
+''' info, picking a unit on a field and the route of a selected unit, each from the main window
+''' after the login.
 ''' </summary>
 Public Class MapAndGridTests
     Public Sub New()

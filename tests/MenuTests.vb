@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' Jobs of the main window's menus (issue 14): treasury and balance sheet, diplomacy, fixed
+''' Jobs of the main window's menus: treasury and balance sheet, diplomacy, fixed
 ''' armies, troop check and conflicts, each reached from its menu item after the login.
 ''' </summary>
 Public Class MenuTests

@@ -1,8 +1,7 @@
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' Issue 17: tearing down a magic wall (job 46), Undo (job 50) and the map editor's combos
-''' (job 51).
+''' Tearing down a magic wall, Undo and the map editor's combos.
 ''' </summary>
 Public Class SpellUndoEditorTests
     Public Sub New()

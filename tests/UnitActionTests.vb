@@ -1,7 +1,7 @@
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' The unit actions of issue 16 (jobs 38 to 42 and 48), each through the main window's button in
+''' The unit actions, each through the main window's button in
 ''' the movement phase with the unit selected in its grid; the results are read back from the realm
 ''' file. The units are the test's own, set up in empty rows of the sample world (numbers x90 and up).
 ''' </summary>

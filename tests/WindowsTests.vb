@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' The windows and controls of issue 4, each opened from its place in the running program after
+''' The windows and controls, each opened from its place in the running program after
 ''' the login. Modal dialogs are read and closed by a timer while their ShowDialog runs.
 ''' </summary>
 Public Class WindowsTests
