@@ -225,7 +225,16 @@ Public Class MapAndGridTests
         Dim heer As DataRow = CType(zeile.DataBoundItem, DataRowView).Row
         ' Army 101 on 27/7 goes by way of 27/6 to 27/5.
         Dim route As New Dictionary(Of String, Integer) From {{"x1", 27}, {"y1", 6}, {"GF_nach", 27}, {"KF_nach", 5}}
+        Dim units As UnitGrid = CType(grid.Parent, UnitGrid), zombies As Boolean = units.ShowZombies
         Try
+            ' Shown with "Show Zombies", empty rows stand on 0/0, no field of the map: one is
+            ' selected after the other.
+            units.ShowZombies = True
+            For Each leer As Integer In {103, 104}
+                grid.ClearSelection()
+                grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells("nummer").Value) = leer).Selected = True
+                Assert.Equal(leer, main.actualFigur)
+            Next
             For Each feld In route
                 heer(feld.Key) = feld.Value
             Next
@@ -238,6 +247,7 @@ Public Class MapAndGridTests
             For Each feld In route
                 heer(feld.Key) = 0
             Next
+            units.ShowZombies = zombies
             main.UnitGrids.Tab.SelectedIndex = tab
         End Try
     End Sub
