@@ -215,6 +215,13 @@ Public Class ArmamentTests
         garrison.befehl_bew = "NO"
         garrison.Befehl_ang = "A"
         main.UnitHelper.saveToDS(garrison)
+        ' Ship 399, east of the site, has combat income too: the garrison is paid from 102 alone.
+        Dim x, y, gf, kf As Integer
+        GFKFHelper.GetXY(27, 8, x, y)
+        GFKFHelper.GetGFKF(x + 1, y, gf, kf)
+        Dim schiffVorher As unititem = main.UnitHelper.getSchiffe(399), schiff As unititem = main.UnitHelper.getSchiffe(399)
+        schiff.GF_von = gf : schiff.KF_von = kf : schiff.Kampfeinnahmen = 100 : schiff.Kampfeinnahmen_alt = 100
+        main.UnitHelper.saveToDS(schiff)
         Dim texts As List(Of String) = Nothing, wizards As List(Of Integer) = Nothing
         AddHandler main.FormClosing, AddressOf KeepOpen
         AddHandler start.FormClosing, AddressOf KeepOpen
@@ -233,6 +240,7 @@ Public Class ArmamentTests
                        End Sub)
             Dim krieger As DataRow = Rows("Krieger", "nummer = 102")(0)
             Assert.Equal("150 150 NO A", $"{krieger("Kampfeinnahmen")} {krieger("Kampfeinnahmen_alt")} {krieger("Befehl_bew")} {krieger("Befehl_ang")}")
+            Assert.Equal(100, CInt(Rows("Schiffe", "nummer = 399")(0)("Kampfeinnahmen")))
             Assert.Equal(1, CInt(Rows("Settings", "")(0)("Phase")))
             Assert.Equal(2, texts.Count)
             ' After the orders are gone, the site lists the new wizard read back from the realm.
@@ -246,6 +254,7 @@ Public Class ArmamentTests
             RemoveHandler main.FormClosing, AddressOf KeepOpen
             RemoveHandler start.FormClosing, AddressOf KeepOpen
             main.UnitHelper.saveToDS(original)
+            main.UnitHelper.saveToDS(schiffVorher)
             Dim settings As settingsitem = main.m_settinglist.getitem(0)
             settings.Phase = 0
             main.m_settinglist.saveToDS(settings)
