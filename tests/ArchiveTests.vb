@@ -2,7 +2,7 @@ Imports System.IO
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' Jobs 3, 4 and 5: a turn archive, written by the end of the turn's zipData, read back by the
+''' A turn archive, written by the end of the turn's zipData, read back by the
 ''' Start window's buttons into the realm file of its month.
 ''' </summary>
 Public Class ArchiveTests

@@ -1,7 +1,7 @@
 Imports WELRIVIA.NET
 
 ''' <summary>
-''' The armament window (menu Rüstung, jobs 6 and 55–64), opened from the main window in phase 0.
+''' The armament window (menu Rüstung), opened from the main window in phase 0.
 ''' Each test works inside the open window and removes the orders it gave.
 ''' </summary>
 Public Class ArmamentTests
