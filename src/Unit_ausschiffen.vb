@@ -88,17 +88,9 @@ Public Class Unit_ausschiffen
         If s.Length < 2 OrElse Not Integer.TryParse(s(0), GF) OrElse Not Integer.TryParse(s(1), KF) Then
             Exit Sub
         End If
-        Dim gefunden As Boolean = False
 
-        For Each ziel In ilist
-            If ziel.gf = GF And ziel.kf = KF Then
-                'Gefunden und weg damit
-                gefunden = True
-                Exit For
-            End If
-
-        Next
-        If Not gefunden Then
+        ziel = ilist.Find(Function(feld) feld.gf = GF And feld.kf = KF)
+        If ziel Is Nothing Then
             Exit Sub
         End If
 
