@@ -30,7 +30,6 @@ Public Class MySettings
     ''' button.
     ''' </summary>
     Private Sub m_grid_CellValidated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles m_grid.CellValidated
-        Me.m_databinding.EndEdit()
         Me.m_ds.Update()
     End Sub
 
