@@ -1114,8 +1114,8 @@ Public Class DBConnection
 
     Public Function ExecuteScalar(ByVal sqlcmd As String, ByVal tablename As String) As String
         Dim retour As String
-        Using dbc As DbScalar(Of Integer) = New DbScalar(Of Integer)(getConstr(tablename), sqlcmd)
-            retour = dbc.Execute().ToString
+        Using dbc As DbScalar(Of String) = New DbScalar(Of String)(getConstr(tablename), sqlcmd)
+            retour = dbc.Execute()
         End Using
         Return retour
     End Function

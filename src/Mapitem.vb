@@ -1634,7 +1634,7 @@ Public Class Mapitem
                 Case 8
                     pic.DrawImage(My.Resources.img_bw.dorf_stufe1, 0, 0)
                 Case 9
-                    pic.DrawImage(My.Resources.img_bw.burg_stufe2, 0, 0)
+                    pic.DrawImage(My.Resources.img_bw.dorf_stufe2, 0, 0)
                 Case 10
                     pic.DrawImage(My.Resources.img_bw.dorf_stufe3, 0, 0)
                 Case 11

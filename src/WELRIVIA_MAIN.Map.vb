@@ -24,10 +24,10 @@ Partial Public Class WELRIVIA_MAIN
                 For Each untDaten As DataRow In unitDS.Table.Rows
 
                     Dim unitid As Integer = untDaten("nummer")
-                    ' The KF value of these units is used as the ship number; the larger of KF_von
-                    ' and KF_nach is taken so an unmoved unit with KF_nach 0 still yields its
-                    ' ship. Example: KF_von 312, KF_nach 0 gives 312.
-                    Dim unitPosition As Integer = Math.Max(CInt(untDaten("KF_nach")), CInt(untDaten("KF_von")))
+                    ' The KF value of these units is used as the ship number: KF_nach when the unit
+                    ' moves onto a ship, else KF_von, so an unmoved unit with KF_nach 0 still yields
+                    ' its ship. Example: KF_von 312, KF_nach 305 gives 305.
+                    Dim unitPosition As Integer = If(CInt(untDaten("GF_nach")) = fixFlotten(0), CInt(untDaten("KF_nach")), CInt(untDaten("KF_von")))
                     Dim unitpositionString As String = untDaten("auf_Flotte").ToString
 
                     ' The unit's own auf_Flotte is brought in line with the ship number from KF
@@ -845,8 +845,8 @@ Partial Public Class WELRIVIA_MAIN
 
                 End If
 
-                Bewegung.GetBPHSChars(ziel_feld.GelaendeTyp, wegerechtokay, ziel_feld(himmelsrichtung_rev) > 1, bp_gelaende, hs_gelaende)
                 wegerechtokay = istKüstengewässer
+                Bewegung.GetBPHSChars(ziel_feld.GelaendeTyp, wegerechtokay, ziel_feld(himmelsrichtung_rev) > 1, bp_gelaende, hs_gelaende)
 
             Else
 

@@ -374,7 +374,7 @@ Partial Public Class WELRIVIA_MAIN
         For Each it In gepluendertehelper.getlist
             Dim mapitm As New Mapitem
             mapitm = m_mapHelper(it.x, it.y)
-            mapitm.VersuchtErobern = True
+            mapitm.VeruschtPluendern = True
 
             m_drawingObject.UpdateMapItem(mapitm)
         Next
@@ -383,7 +383,7 @@ Partial Public Class WELRIVIA_MAIN
         For Each it In erobterhelper.getlist
             Dim mapitm As New Mapitem
             mapitm = m_mapHelper(it.x, it.y)
-            mapitm.VeruschtPluendern = True
+            mapitm.VersuchtErobern = True
 
             m_drawingObject.UpdateMapItem(mapitm)
         Next

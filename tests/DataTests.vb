@@ -17,6 +17,17 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub TheDatabaseVersionIsReadAsTheTextItIsStoredAs()
+        Dim db As New DBConnection()
+        db.SetDBVersion("3.0")
+        Try
+            Assert.Equal("3.0", db.GetDBVersion())
+        Finally
+            db.SetDBVersion("3.1")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ArmamentOrderForANewCharacterFillsTheNextFreeCharsSlot()
         Dim orders As New ruestung_unitHelper With {.ruestung_unitDS = DBConnection.getdata("ruestung")}
         orders.saveToDS(New ruestungsunititem With {.beschriftung = "C9", .name_x = "Knappe", .GP_ges = 7, .GP_akt = 7, .gf = 27, .kf = 8, .nummer = 600})

@@ -121,13 +121,20 @@ Public Class MenuTests
             main.ReloadMapToolStripMenuItem.PerformClick()
             heer("GF_nach") = 31
             heer("KF_nach") = 7
+            ' The army also orders a conquest of 31/7 and a plunder of 31/8, each marked on its field.
+            heer("Befehl_erobert") = "E:31/7;P:31/8;"
             main.ZeigeEreignisseToolStripMenuItem.PerformClick()
             Dim konflikte As Konflikte = Application.OpenForms.OfType(Of Konflikte)().Single()
             Dim gegner As List(Of String) = konflikte.m_kol_grid.Rows.Cast(Of DataGridViewRow)().
                 Select(Function(z) $"{z.Cells("KOLGC_idstr").Value} {z.Cells("KOLGC_kol_reich").Value} {z.Cells("KOLGC_gf").Value}/{z.Cells("KOLGC_kf").Value}").ToList()
             konflikte.Close()
             Assert.Contains("101/103 Yaromo 31/7", gegner)
+            Dim x, y, x2, y2 As Integer
+            GFKFHelper.GetXY(31, 7, x, y)
+            GFKFHelper.GetXY(31, 8, x2, y2)
+            Assert.Equal({True, False, False, True}, {main.m_mapHelper(x, y).VersuchtErobern, main.m_mapHelper(x, y).VeruschtPluendern, main.m_mapHelper(x2, y2).VersuchtErobern, main.m_mapHelper(x2, y2).VeruschtPluendern})
         Finally
+            heer("Befehl_erobert") = ""
             heer("GF_nach") = ziel(0)
             heer("KF_nach") = ziel(1)
             IO.File.WriteAllBytes(datei, inhalt)

@@ -134,6 +134,27 @@ Public Class MovementTests
     End Sub
 
     <Fact>
+    Public Sub WizardOnCoastalWaterPaysTheCostWithRightOfWay()
+        ' Wizard 501 at 27/10 (x 4, y 6) steps W onto the water 26/13 by its own realm's coast.
+        Moving(501, Sub(main)
+                        Dim kosten As Databoss = DBConnection.getdata("BEW_Chars")
+                        Dim wasser As DataRow = kosten.Table.Select("Gelaende = 1").Single()
+                        wasser("Wegerecht") = 3
+                        kosten.Update()
+                        main.Bewegung.init()
+                        Try
+                            main.btn_BEW_Char_W.PerformClick()
+                            Dim wizard As DataRow = Stored("Zauberer", 501)
+                            Assert.Equal({26, 13}, {wizard("GF_nach"), wizard("KF_nach")}.Select(Function(v) CInt(v)))
+                        Finally
+                            wasser("Wegerecht") = 100
+                            kosten.Update()
+                            main.Bewegung.init()
+                        End Try
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MovesIntoUnownedLandOrderConquestOrPlunder()
         ' Riders 201 at 27/9 (x 7, y 5): NW stays in the own realm, NO reaches unowned 2/17 in
         ' conquer mode; after "Plündern" NW reaches 2/12.

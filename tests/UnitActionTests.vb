@@ -110,6 +110,21 @@ Public Class UnitActionTests
     End Sub
 
     <Fact>
+    Public Sub AnArmyMovedToAnotherShipIsLoadedOnTheNewShip()
+        ' Army 197 moves in the realm's fleet field 9001 from ship 389 to ship 388; the map is loaded again.
+        Dim main As WELRIVIA_MAIN = World.MainWindow()
+        Aufstellen(main.m_unitDS, "Krieger", 197, "staerke", 10, "HF", 1, "GF_von", 9001, "KF_von", 389, "GF_nach", 9001, "KF_nach", 388)
+        Try
+            main.ReloadMapToolStripMenuItem.PerformClick()
+            Assert.Equal({"388", "#197", ""}, {Moves.Stored("Krieger", 197)("auf_Flotte"), Moves.Stored("Schiffe", 388)("auf_Flotte"), Moves.Stored("Schiffe", 389)("auf_Flotte")})
+        Finally
+            Aufstellen(main.m_unitDS, "Krieger", 197, "staerke", 0, "HF", 0, "GF_von", 0, "KF_von", 0, "GF_nach", 0, "KF_nach", 0, "auf_Flotte", "")
+            Aufstellen(main.m_unitDS, "Schiffe", 388, "auf_Flotte", "")
+            Aufstellen(main.m_unitDS, "Schiffe", 389, "auf_Flotte", "")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StandStillKeepsArmyWizardAndCharacterInPlace()
         Bewegungsphase(Sub(main)
                            Aufstellen(main.m_unitDS, "Krieger", 196, "staerke", 10, "HF", 1, "GF_von", 28, "KF_von", 15)
